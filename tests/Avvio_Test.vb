@@ -1,3 +1,6 @@
+' Windows Forms state is global (the program's modules, the current directory): tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' What every test class runs first: the program's own start (Avvio.Inizializza), from the folder
 ''' that holds the program and its data, as the README's start command does.
@@ -9,12 +12,11 @@ Public Module Avvio_Test
     Public Sub Prepara()
         If avviato Then Return
         IO.Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
+        ' As LANG=it_IT.UTF-8 gives: the code reads and writes decimal commas.
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("it-IT")
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
         Avvio.Inizializza()
         avviato = True
     End Sub
 
 End Module
-
-' Windows Forms state is global (the program's modules, the current directory): tests run one at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>

@@ -1,0 +1,27 @@
+-- Temperature97: temperature medie trimestrali dell'aria ambiente (°C), Trimestre1 = gen-mar ... Trimestre4 = ott-dic
+CREATE TABLE TemperatureMedie (City TEXT, Trimestre1 REAL, Trimestre2 REAL, Trimestre3 REAL, Trimestre4 REAL);
+INSERT INTO TemperatureMedie VALUES ('Berlin', 2.3, 13.8, 17.8, 5.5);
+INSERT INTO TemperatureMedie VALUES ('Dubai', 21.0, 31.2, 34.7, 24.7);
+INSERT INTO TemperatureMedie VALUES ('Istanbul', 6.5, 16.3, 22.7, 11.8);
+INSERT INTO TemperatureMedie VALUES ('London', 6.3, 13.8, 17.8, 8.7);
+INSERT INTO TemperatureMedie VALUES ('Madrid', 8.5, 17.5, 24.2, 10.3);
+INSERT INTO TemperatureMedie VALUES ('Milano', 5.3, 17.3, 22.0, 8.3);
+INSERT INTO TemperatureMedie VALUES ('Moskva', -4.5, 12.5, 15.8, 0.2);
+INSERT INTO TemperatureMedie VALUES ('Palermo', 12.0, 19.5, 26.0, 16.8);
+INSERT INTO TemperatureMedie VALUES ('Paris', 6.5, 15.2, 19.0, 8.5);
+INSERT INTO TemperatureMedie VALUES ('Roma', 9.5, 18.5, 24.3, 13.0);
+INSERT INTO TemperatureMedie VALUES ('Stockholm', -0.5, 11.7, 16.2, 3.5);
+INSERT INTO TemperatureMedie VALUES ('Tokyo', 7.0, 18.2, 24.8, 12.7);
+CREATE TABLE TemperatureMedie_US (City TEXT, trimestre1 REAL, trimestre2 REAL, trimestre3 REAL, trimestre4 REAL);
+INSERT INTO TemperatureMedie_US VALUES ('Atlanta GA', 9.5, 21.2, 25.2, 12.0);
+INSERT INTO TemperatureMedie_US VALUES ('Boston MA', 0.5, 14.5, 21.3, 7.0);
+INSERT INTO TemperatureMedie_US VALUES ('Chicago IL', -1.3, 15.3, 21.5, 5.2);
+INSERT INTO TemperatureMedie_US VALUES ('Denver CO', 1.3, 14.0, 20.7, 4.3);
+INSERT INTO TemperatureMedie_US VALUES ('Detroit MI', -1.2, 14.8, 21.0, 5.3);
+INSERT INTO TemperatureMedie_US VALUES ('Houston TX', 14.7, 25.2, 28.7, 17.0);
+INSERT INTO TemperatureMedie_US VALUES ('Los Angeles CA', 15.2, 18.7, 22.7, 17.2);
+INSERT INTO TemperatureMedie_US VALUES ('Miami FL', 21.2, 26.3, 28.7, 23.7);
+INSERT INTO TemperatureMedie_US VALUES ('Minneapolis MN', -5.3, 14.5, 20.3, 0.8);
+INSERT INTO TemperatureMedie_US VALUES ('New York NY', 2.8, 17.3, 23.8, 9.2);
+INSERT INTO TemperatureMedie_US VALUES ('Phoenix AZ', 16.0, 28.0, 33.7, 18.3);
+INSERT INTO TemperatureMedie_US VALUES ('Seattle WA', 6.7, 13.5, 18.5, 8.2);
