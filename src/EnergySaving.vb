@@ -199,7 +199,7 @@ Public Class EnergySaving
     ''' <summary>
     ''' Copies the form state into shared variables. Indexes 0 to 3 are winter, spring, summer and
     ''' autumn. These match quarters 1 to 4 on screen and January–March to October–December in the
-    ''' report. Day counts are not copied here.
+    ''' report.
     ''' </summary>
     Private Sub AggiornaSettaggi()
 
@@ -230,6 +230,12 @@ Public Class EnergySaving
         TemperaturaAmbienteMedia(1) = txtAverageAmbientTemperaturePrimavera.Text   ' primavera
         TemperaturaAmbienteMedia(2) = txtAverageAmbientTemperatureEstiva.Text      ' estate
         TemperaturaAmbienteMedia(3) = txtAverageAmbientTemperatureAutunnale.Text   ' autunno
+        'giorni lavorativi stagionali e località scelta
+        GiorniLavoroStagionali(0) = txtGiorniInverno.Text
+        GiorniLavoroStagionali(1) = txtGiorniPrimavera.Text
+        GiorniLavoroStagionali(2) = txtGiorniEstate.Text
+        GiorniLavoroStagionali(3) = txtGiorniAutunno.Text
+        RigaCittàSelezionata = cmbCountry.SelectedIndex
 
         'costi
         Moneta = cbUMMonetarie.SelectedItem.ToString
@@ -878,7 +884,7 @@ Public Class EnergySaving
                 contr = Image.FromFile(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, ".\Image\prisavel.png"))
             Case "TALSANOR"
                 contr = Image.FromFile(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, ".\Image\logo-talsanor.png"))
-            Case "SOLVOTIA_DENVER"
+            Case "SOLVOTIA_BRAMERIX"
                 contr = Image.FromFile(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, ".\Image\solvotia.bmp"))
         End Select
 

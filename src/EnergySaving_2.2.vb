@@ -76,7 +76,7 @@ Public Class EnergySaving_2
         EnergySaving_Compet = optYes.Checked
 
         ' Example: IndiceModello 1000 gives LitriAria 100 and PiLanrotec Int(555.6) = 555.
-        LitriAria = IndiceModello / 10
+        LitriAria = indice / 10
         PiLanrotec = Int(LitriAria / 0.18)
 
         ' 1 psi is 6.89476 kPa. Both pressures are converted together so they stay in one unit.
@@ -219,7 +219,7 @@ Public Class EnergySaving_2
                 img = Image.FromFile(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, ".\Image\prisavel" & ".png"))
             Case "TALSANOR"
                 img = Image.FromFile(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, ".\Image\logo-talsanor" & ".png"))
-            Case "SOLVOTIA_DENVER"
+            Case "SOLVOTIA_BRAMERIX"
                 img = Image.FromFile(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, ".\Image\solvotia.bmp"))
         End Select
 

@@ -55,6 +55,7 @@ Public Class Essiccatore
     ''' </summary>
     Public _energySavingVar As Boolean = False
     Public _ScartoPortata As Double
+    Public Property ListPosition As Integer
 
     ''' <summary>
     ''' Sets nothing. Until assigned, every Double and Indice read 0 and every String reads Nothing,

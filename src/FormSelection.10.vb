@@ -74,6 +74,7 @@ Partial Public Class FormSelection
             .QAA = Math.Round(alfa(id, 30), 1)
             .QEV = Math.Round(alfa(id, 31), 1)
             .ScartoPortata = Math.Round(idPot, 1)
+            .ListPosition = MyListOfDryerGen.Count 'posizione nella lista (ordine degli slot)
         End With
 
         ' The record is added only after every field is filled.

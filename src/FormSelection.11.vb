@@ -19,9 +19,8 @@ Partial Public Class FormSelection
             'Creazione colonna
 
             dataResult.Columns.Add("Column" & dataResult.Columns.Count, MyListOfDryerGen.Item(i).Modello)
-            ' This tests the selected dryer, not the loop item, so every column gets the same grid
-            ' type.
-            If ESSICCATORE_SELEZIONATO.Modello.Contains("W") = True Then
+            ' This tests the loop item, so TipoGriglia follows the dryer of this column.
+            If MyListOfDryerGen.Item(i).Modello.Contains("W") = True Then
 
 
                 TipoGriglia = 2
@@ -177,7 +176,7 @@ Partial Public Class FormSelection
                 dataResult.Rows(23).Cells(dataResult.Columns.Count - 1).Style.ForeColor = Color.White
 
             End If
-            dataResult.Rows(24).Cells(dataResult.Columns.Count - 1).Value = ESSICCATORE_SELEZIONATO.Alimentazione      'alimentazione
+            dataResult.Rows(24).Cells(dataResult.Columns.Count - 1).Value = MyListOfDryerGen.Item(i).Alimentazione      'alimentazione
             ' Dots are turned into commas before CDbl, which parses with the current culture. Text
             ' that is not a number throws, and nothing in this method catches it.
             dataResult.Rows(25).Cells(dataResult.Columns.Count - 1).Value = Format(CDbl(txtTempAsp.Text.Replace(".", ",")), "0.00")
@@ -191,9 +190,9 @@ Partial Public Class FormSelection
 
 
             If click = True Then
-                dataResult.Rows(28).SetValues(dataResult.Rows(28).Cells(0).Value, "", CheckState.Checked)
+                dataResult.Rows(28).Cells(dataResult.Columns.Count - 1).Value = True
             Else
-                dataResult.Rows(28).SetValues(dataResult.Rows(28).Cells(0).Value, "", CheckState.Unchecked)
+                dataResult.Rows(28).Cells(dataResult.Columns.Count - 1).Value = False
             End If
 
 

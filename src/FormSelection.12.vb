@@ -93,7 +93,7 @@ Partial Public Class FormSelection
         ' refrigerant flags; otherwise PRSC_Max stays at the caller's value, or 14 for SPL at
         ' indice 80 or 100.
         Select Case BRAND
-            Case "CHAMPION", "COMPAIR_AUS", "DH_AUS"
+            Case "CHAMPION", "TALSANOR_AUS", "DH_AUS"
 
                 If R134 = 1 Then
                     PRSC_Max = 16

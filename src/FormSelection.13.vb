@@ -250,7 +250,7 @@ Partial Public Class FormSelection
                 DITTA = "Brand C"
             Case "QUAVARIX"
                 lblNomeProgramma.Text = programma
-            Case "SOLVOTIA_DENVER"
+            Case "SOLVOTIA_BRAMERIX"
                 lblNomeProgramma.Text = programma
                 PictureBox1.Image = My.Resources.solvotia
 

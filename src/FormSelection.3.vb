@@ -52,6 +52,8 @@ Partial Public Class FormSelection
 
             ' Reset before the calculation so the check below reads only this run's result.
             ConvergenzaRaggiunta = False
+            ' MEMO sets it again only for a dryer rated in this run (input accepted, SPL/PST converged).
+            ESSICCATORE_SELEZIONATO = Nothing
             SceltaManuale()
             Me.RichTextBox1.Text = nn(0) & vbCrLf
             Me.RichTextBox1.Text = Me.RichTextBox1.Text & nn(1) & vbCrLf
@@ -60,6 +62,7 @@ Partial Public Class FormSelection
             ' Only for PST and SPL does a failed convergence stop here, before output and the tab
             ' switch; other ranges go on to output even when ConvergenzaRaggiunta is still False.
             If ConvergenzaRaggiunta = False And (optPST.Checked = True Or optSPL.Checked = True) Then Exit Sub
+            If ESSICCATORE_SELEZIONATO Is Nothing Then Exit Sub
 
 
             ' The output sheet is built only while the grid has at most two columns, so later
@@ -111,6 +114,10 @@ Partial Public Class FormSelection
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub SceltaManuale()
+
+        ' Come CampiVuoti in SceltaAutomatica, ma la portata puo' restare vuota (vale 0): un campo vuoto
+        ' fermerebbe CDbl in MemorizzaMaskEdBox, per cui il calcolo non parte e compare la nota Label1.
+        If {txtAirWorkPressure, txtTempAirIngEssic, txtDewPoint, txtPressAsp, txtTempAsp, txtUMREL, txtTempCond, txtCoeffSporCond, txtTempAirAcqRaffCond}.Any(Function(c) c.Text = "") Then Label1.Visible = True : Exit Sub
 
         MemorizzaMaskEdBox()
 

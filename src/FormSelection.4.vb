@@ -4,7 +4,7 @@ Partial Public Class FormSelection
             ''' <summary>
             ''' This recomputes indice, the size index for the rating calculation, from the selected
             ''' model text and the current brand, frequency, cooling, refrigerant and series
-            ''' settings. It expects an item to be selected, because the LANROTEC and BOGE branches
+            ''' settings. It expects an item to be selected, because the LANROTEC and PRISAVEL branches
             ''' read SelectedItem without checking it. A brand not listed in the Select Case leaves
             ''' indice as it was.
             ''' </summary>
@@ -21,11 +21,10 @@ Partial Public Class FormSelection
 
                     Case "LANROTEC"
 
-                        ' This drops the first four characters and then every "T" anywhere in the
-                        ' rest, not only at the end. The item must be at least four characters
-                        ' long, or Substring throws. For example, a four-character prefix followed
-                        ' by "52T-ES" leaves "52-ES".
-                        ModelloVar = cmbModel.SelectedItem.ToString.Substring(4, cmbModel.SelectedItem.Length - 4).Replace("T", "")
+                        ' This drops the range name up to its space ("SPE ", "ZENMEREX ") and then
+                        ' every "T" anywhere in the rest, not only at the end. For example, a
+                        ' prefix followed by "52T-ES" leaves "52-ES".
+                        ModelloVar = cmbModel.SelectedItem.ToString.Substring(cmbModel.SelectedItem.ToString.IndexOf(" ") + 1).Replace("T", "")
                         ' The flags are raised for any text whose last two characters are "ES",
                         ' but the removal only takes out the literal "-ES".
                         If Strings.Right(ModelloVar, 2) = "ES" Then
@@ -107,7 +106,7 @@ Partial Public Class FormSelection
                     ' This drops the first two characters and every "W", which leaves the numeric
                     ' part: "DS220W" gives "220". Any combination not matched below keeps this
                     ' parsed value.
-                    Case "BOGE"
+                    Case "PRISAVEL"
                         indice = (cmbModel.SelectedItem.ToString.Substring(2, cmbModel.SelectedItem.Length - 2)).Replace("W", "")
 
                         If AIR = 1 And R134 = 1 And optSPL.Checked Then
@@ -176,7 +175,7 @@ Partial Public Class FormSelection
                     ' There is no generic parse here. indice changes only when the selected name
                     ' and the settings match one of the lists below, and any other name leaves
                     ' indice at the value from the previous selection.
-                    Case "GARDNER_DENVER"
+                    Case "SOLVOTIA_BRAMERIX"
                         If AIR = 1 And HERTZ50 = 1 And R134 = 1 And optSPL.Checked Then
                             If cmbModel.SelectedItem.ToString = "GDD4HS" Then indice = 4
                             If cmbModel.SelectedItem.ToString = "GDD6HS" Then indice = 6
@@ -281,10 +280,10 @@ Partial Public Class FormSelection
 
                         End If
 
-                    ' As with GARDNER_DENVER, only an exact name sets indice, and an unmatched
+                    ' As with SOLVOTIA_BRAMERIX, only an exact name sets indice, and an unmatched
                     ' name keeps the previous value. The SPL lists check neither AIR nor the
                     ' refrigerant.
-                    Case "COMPAIR"
+                    Case "TALSANOR"
                         If optSPL.Checked Then
                             If HERTZ50 = 1 Then
 

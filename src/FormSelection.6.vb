@@ -116,11 +116,10 @@ Partial Public Class FormSelection
         Dim check As Boolean = False
         dataResult.Rows(28).Cells(dataResult.Columns.Count - 1) = New DataGridViewCheckBoxCell
         If check Then
-            ' SetValues writes cells in order from column 0, so the label in column 0 is written
-            ' back unchanged.
-            dataResult.Rows(28).SetValues(dataResult.Rows(28).Cells(0).Value, "", CheckState.Checked)
+            ' Only the new column's tick is written, so the ticks of earlier columns are kept.
+            dataResult.Rows(28).Cells(dataResult.Columns.Count - 1).Value = True
         Else
-            dataResult.Rows(28).SetValues(dataResult.Rows(28).Cells(0).Value, "", CheckState.Unchecked)
+            dataResult.Rows(28).Cells(dataResult.Columns.Count - 1).Value = False
         End If
 
         dataResult.Rows(29).Cells(dataResult.Columns.Count - 1) = New DataGridViewButtonCell

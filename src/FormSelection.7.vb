@@ -153,14 +153,14 @@ Partial Public Class FormSelection
 
   Sub AggiornaFamigliaModelli()
     Select Case BRAND
-      Case "BOGE"
-        Gamme_Boge()
+      Case "PRISAVEL"
+        Gamme_Prisavel()
       Case "LANROTEC"
         Gamme_Lanrotec()
-      Case "GARDNER_DENVER"
-        Gamme_GARDNER_DENVER()
-      Case "COMPAIR"
-        Gamme_COMPAIR()
+      Case "SOLVOTIA_BRAMERIX"
+        Gamme_SOLVOTIA_BRAMERIX()
+      Case "TALSANOR"
+        Gamme_TALSANOR()
     End Select
   End Sub
 
@@ -212,7 +212,7 @@ Partial Public Class FormSelection
       Dim _hasSelectedQuotations As Boolean = False
 
       For _j = 2 To Me.dataResult.ColumnCount - 1 Step 1
-        If dataResult.Rows(dataResult.Rows.Count - 1).Cells(_j).Value = True Then
+        If dataResult.Rows(28).Cells(_j).Value = True Then
           PrintingFields.Add(_j)
           _hasSelectedQuotations = True
         End If

@@ -441,11 +441,11 @@ Continua_1:
                     pos(1) = pos(2)
                     segno(1) = segno(2)
 
-                    ind(2) = ind(3)
-                    pos(2) = pos(3)
-                    segno(2) = segno(3)
+                    ind(2) = ind(1) + 1
+                    pos(2) = DF_fin(ind(2))
+                    segno(2) = IIf(DF_fin(ind(2)) >= 0, 1, -1)
 
-                    ind(3) = ind(2) + 2
+                    ind(3) = ind(1) + 2
                     pos(3) = DF_fin(ind(3))
                     If DF_fin(ind(3)) >= 0 Then
                         segno(3) = 1
@@ -480,9 +480,11 @@ Continua_1:
                 End If
             End If
             ' Neighbours outside ±0.6 get the 100 sentinel, so the later pos < 100 checks drop
-            ' them. pos(2) is inside the band by construction.
+            ' them. pos(2) is a neighbour too when the best entry is the first or the last.
             test = Math.Abs(pos(3)) > deltapc
             If test Then pos(3) = 100
+            test = Math.Abs(pos(2)) > deltapc
+            If test Then pos(2) = 100
             test = Math.Abs(pos(1)) > deltapc
             If test Then pos(1) = 100
 

@@ -2,6 +2,7 @@ Imports System.IO
 Imports PdfSharp
 Imports PdfSharp.Drawing
 Imports PdfSharp.Pdf
+Imports Point = PdfSharp.Drawing.XPoint
 Partial Public Class FormStampa
     Inherits Form
 
@@ -10,13 +11,11 @@ Partial Public Class FormStampa
     ''' closes the form when the queue is empty or the user stops.
     ''' </summary>
     Private Sub creaPDF()
-        ' Declared outside the loop and only ever set to True. Once the user accepts filters for
-        ' one dryer, the flag stays True for every later dryer handled in this call, whatever is
-        ' answered afterwards.
-        Dim filtri As Boolean = False
         ' One pass builds, saves and opens the PDF for the dryer at the head of PrintingFields.
         ' The loop repeats only through Continue Do and otherwise leaves by Exit Do.
         Do
+            ' Set again for every dryer, so a "No" or a model without filters prints none.
+            Dim filtri As Boolean = False
             Dim connFiltri As New System.Data.OleDb.OleDbConnection
             connFiltri.ConnectionString = My.Settings.newFiltriConnectionString
             ' The connection is opened here and closed in whichever branch runs below. Because it
@@ -92,13 +91,13 @@ Partial Public Class FormStampa
             ' therefore hold one of these four strings.
             Select Case BRAND
                 Case "LANROTEC"
-                    img = XImage.FromGdiPlusImage(My.Resources.logo_seldelio)
+                    img = XImage.FromStream(PngStream(My.Resources.logo_seldelio))
                 Case "PRISAVEL"
-                    img = XImage.FromGdiPlusImage(My.Resources.prisavel)
+                    img = XImage.FromStream(PngStream(My.Resources.prisavel))
                 Case "TALSANOR"
-                    img = XImage.FromGdiPlusImage(My.Resources.logo_talsanor)
+                    img = XImage.FromStream(PngStream(My.Resources.logo_talsanor))
                 Case "SOLVOTIA_BRAMERIX"
-                    img = XImage.FromGdiPlusImage(My.Resources.solvotia)
+                    img = XImage.FromStream(PngStream(My.Resources.solvotia))
 
             End Select
 
@@ -116,7 +115,7 @@ Partial Public Class FormStampa
             ' The logo is drawn at half its natural size with its top-left corner at (170, 20). A
             ' logo taller than 120 pt at full size would reach the rule at y 80.
             gfx.DrawImage(img, 170, 20, img.PointWidth / 2, img.PointHeight / 2)
-            Dim myPen = New XPen(Color.Black)
+            Dim myPen = New XPen(XColors.Black)
             ' Header rule. A second rule at y 140 closes the date, reference and customer block,
             ' whose rows are at 90, 105 and 120 with labels at x 32 and values at x 140.
             gfx.DrawLine(myPen, 32, 80, 540, 80)
@@ -1554,11 +1553,11 @@ Partial Public Class FormStampa
                     doc.Save(nomefile)
                     ' Process.Start on a .pdf path opens the file with whatever program the
                     ' Windows shell associates with .pdf.
-                    Process.Start(nomefile)
+                    ApriPdf(nomefile)
                 End If
             Else
                 doc.Save(nomefile)
-                Process.Start(nomefile)
+                ApriPdf(nomefile)
             End If
 
             ' The dryer just printed is removed from the head of the list before the question is
@@ -1585,4 +1584,21 @@ Partial Public Class FormStampa
         Loop
 
     End Sub
+
+    ' Apre il PDF con il visualizzatore del desktop. Mono (6.8) non passa i documenti a xdg-open:
+    ' Process.Start lancia "Access denied", per cui xdg-open si chiama per nome.
+    Private Sub ApriPdf(ByVal nomefile As String)
+        Try
+            Process.Start(nomefile)
+        Catch ex As System.ComponentModel.Win32Exception
+            Process.Start("xdg-open", """" & nomefile & """")
+        End Try
+    End Sub
+
+    ' Il logo passa a PDFsharp come stream PNG
+    Private Function PngStream(ByVal img As Image) As MemoryStream
+        PngStream = New MemoryStream
+        img.Save(PngStream, System.Drawing.Imaging.ImageFormat.Png)
+        PngStream.Position = 0
+    End Function
 End Class

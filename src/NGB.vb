@@ -475,7 +475,7 @@ fine:
                 If Modello = "DH 018" Then Modello = "DH 022"
         End Select
     End Sub
-    Sub MODELLI_NGB(ByVal indice, ByVal TEV, ByVal MODCP, ByVal PA(), ByVal PR())
+    Sub MODELLI_NGB(ByVal indice, ByRef TEV, ByVal MODCP, ByVal PA(), ByVal PR())
         Select Case indice
             Case 4
                 Modello = "SPH 004"

@@ -106,8 +106,9 @@ Ciclo:
             End If
 
             Do
-                ' End stops the whole application, not only this rating.
-                If T_Ingr_Evap > T_Ingr_Dryer Then End
+                ' End stops the whole application, not only this rating. Only the finest step
+                ' goes on from the previous T_Ingr_Evap; the others restart it at Ripeti.
+                If H = 10 / Fattore And T_Ingr_Evap > T_Ingr_Dryer Then End
                 PassoEvap = 10
                 ' At the finest flow step the search resumes 0.1 above the previous inlet
                 ' temperature instead of restarting PassoEvap below the dryer inlet.

@@ -343,7 +343,7 @@ Public Class frmCostComp
                 logoSeldelio = My.Resources.prisavel
             Case "TALSANOR"
                 logoSeldelio = My.Resources.logo_talsanor
-            Case "SOLVOTIA_DENVER"
+            Case "SOLVOTIA_BRAMERIX"
                 logoSeldelio = My.Resources.solvotia
             Case Else
                 logoSeldelio = My.Resources.logo_seldelio
@@ -496,7 +496,7 @@ Public Class frmCostComp
         Dim fontRig, fontParameter2, fontR, fontSmallGrigio_C As PdfSharp.Drawing.XFont
         Dim format As PdfSharp.Drawing.XStringFormat
         Dim labelRiferimento As PdfSharp.Drawing.XRect
-        Dim myBrush As New SolidBrush(Color.Black)
+        Dim myBrush As PdfSharp.Drawing.XBrush = PdfSharp.Drawing.XBrushes.Black
         ' Create a new PDF document
         Dim document As New PdfSharp.Pdf.PdfDocument
         Dim logoSeldelio As PdfSharp.Drawing.XImage
@@ -524,20 +524,20 @@ Public Class frmCostComp
 
         posX = 10
         posY = 10
-        Dim myPen As System.Drawing.Pen = System.Drawing.Pens.Black
+        Dim myPen As PdfSharp.Drawing.XPen = PdfSharp.Drawing.XPens.Black
 
         posXX = 0
         Call RecuperaRigheDiStampa()
 
         Select Case BRAND
             Case "PRISAVEL"
-                logoSeldelio = PdfSharp.Drawing.XImage.FromGdiPlusImage(My.Resources.prisavel)
+                logoSeldelio = PdfSharp.Drawing.XImage.FromStream(PngStream(My.Resources.prisavel))
             Case "TALSANOR"
-                logoSeldelio = PdfSharp.Drawing.XImage.FromGdiPlusImage(My.Resources.logo_talsanor)
-            Case "SOLVOTIA_DENVER"
-                logoSeldelio = PdfSharp.Drawing.XImage.FromGdiPlusImage(My.Resources.solvotia)
+                logoSeldelio = PdfSharp.Drawing.XImage.FromStream(PngStream(My.Resources.logo_talsanor))
+            Case "SOLVOTIA_BRAMERIX"
+                logoSeldelio = PdfSharp.Drawing.XImage.FromStream(PngStream(My.Resources.solvotia))
             Case Else
-                logoSeldelio = PdfSharp.Drawing.XImage.FromGdiPlusImage(My.Resources.logo_seldelio)
+                logoSeldelio = PdfSharp.Drawing.XImage.FromStream(PngStream(My.Resources.logo_seldelio))
         End Select
 
         ' PDF coordinates are points, so the logo is smaller and the value column sits at 450
@@ -681,6 +681,13 @@ Public Class frmCostComp
 
     End Sub
 
+    ' Il logo passa a PDFsharp come stream PNG
+    Private Function PngStream(ByVal img As Image) As MemoryStream
+        PngStream = New MemoryStream
+        img.Save(PngStream, System.Drawing.Imaging.ImageFormat.Png)
+        PngStream.Position = 0
+    End Function
+
     Private Sub TraduciForm()
         Try
 
@@ -690,7 +697,7 @@ Public Class frmCostComp
             Dim dt As New DataTable
             ' The language code is the column name. Any "]" is doubled so the name stays inside
             ' the brackets. R(1) below is that column.
-            Dim query As String = "SELECT NomeControllo ,[" & Replace(language, "]", "]]") & "] FROM tbl_DryRating where form='frmCostComp'"
+            Dim query As String = "SELECT NomeControllo ,[" & Strings.Replace(language, "]", "]]") & "] FROM tbl_DryRating where form='frmCostComp'"
             Dim da As New OleDb.OleDbDataAdapter(query, cn)
 
             da.Fill(dt)

@@ -1,0 +1,224 @@
+Imports System.Reflection
+
+''' <summary>
+''' Risparmio energetico (EnergySaving con FormPercentOfUsage e profilo utente), confronto con la
+''' concorrenza (EnergySaving_2) e confronto dei costi (frmCostComp), attraverso le form.
+''' </summary>
+Public Class EnergySavingTests
+
+    Public Sub New()
+        Avvio_Test.Prepara()
+        ' come sotto Application.Run: il BackgroundWorker torna al thread delle form
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+    End Sub
+
+    ' Valuta il modello a mano (condizioni ISO) e apre l'energy saving dalla riga 0 della griglia.
+    Private Shared Sub ValutaEApriEnergySaving(modello As String, lavoro As Action(Of EnergySaving))
+        Using sel As New FormSelection
+            sel.Show()
+            sel.optAria.Checked = True
+            If modello.StartsWith("SPE") Then
+                sel.optR134a.Checked = True
+                sel.optSPL.Checked = True
+            End If
+            sel.cmbModel.SelectedItem = modello
+            MyListOfDryerTable.Clear()
+            sel.btnCompute.PerformClick()
+            sel.dataResult.CurrentCell = sel.dataResult.Rows(0).Cells(2)
+            NelDialogo(Sub() Invoca(sel, "dataResult_CellContentClick", sel.dataResult, New DataGridViewCellEventArgs(2, 0)), lavoro)
+        End Using
+    End Sub
+
+    ' Apre un dialogo modale; dal suo ciclo di messaggi esegue lavoro e poi lo chiude.
+    Private Shared Sub NelDialogo(Of T As Form)(apri As Action, lavoro As Action(Of T))
+        Dim errore As Exception = Nothing
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim dlg = Application.OpenForms.OfType(Of T)().LastOrDefault()
+                                   If dlg Is Nothing OrElse Not dlg.Visible Then Return
+                                   timer.Stop()
+                                   Try
+                                       lavoro(dlg)
+                                   Catch ex As Exception
+                                       errore = ex
+                                   End Try
+                                   dlg.Close()
+                               End Sub
+        timer.Start()
+        apri()
+        timer.Stop()
+        If errore IsNot Nothing Then Throw New Exception(errore.Message, errore)
+    End Sub
+
+    ' Esegue azione chiudendo ogni finestra di messaggio che apre; rende quante ne ha chiuse.
+    Private Shared Function Messaggi(azione As Action) As Integer
+        Dim chiusi As Integer
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name = "MessageBoxForm").ToList
+                                       f.Close()
+                                       chiusi += 1
+                                   Next
+                               End Sub
+        timer.Start()
+        azione()
+        timer.Stop()
+        Return chiusi
+    End Function
+
+    Private Shared Sub Invoca(oggetto As Object, metodo As String, ParamArray argomenti As Object())
+        Dim tipo = oggetto.GetType
+        Dim m As MethodInfo = Nothing
+        While m Is Nothing
+            m = tipo.GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance)
+            tipo = tipo.BaseType
+        End While
+        m.Invoke(oggetto, argomenti)
+    End Sub
+
+    ' Calcola e attende il BackgroundWorker (al massimo un minuto); rende il risparmio mostrato.
+    Private Shared Function Calcola(es As EnergySaving) As Integer
+        es.txtRisparmio.Text = ""
+        es.btnCalculate.PerformClick()
+        Dim limite = Now.AddMinutes(1)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop While es.BackgroundWorker1.IsBusy AndAlso Now < limite
+        Return CInt(es.txtRisparmio.Text)
+    End Function
+
+    <Fact>
+    Public Sub RisparmioAnnuoPSTSegueCittàGiorniEPercentualiDiUso()
+        Dim risparmi As New List(Of Integer)
+        ValutaEApriEnergySaving("PST 260", Sub(es)
+                                               es.txtCostoEnergia.Text = "0,15"
+                                               es.optWorld.Checked = True
+                                               es.cmbCountry.SelectedItem = "Dubai"
+                                               Assert.Equal("34,7", es.txtAverageAmbientTemperatureEstiva.Text)
+                                               risparmi.Add(Calcola(es))
+                                               es.optUS.Checked = True
+                                               es.cmbCountry.SelectedItem = "Boston MA"
+                                               risparmi.Add(Calcola(es))
+                                               ' la stampa, con il logo letto da disco
+                                               Using bmp As New Bitmap(850, 1100), g = Graphics.FromImage(bmp)
+                                                   Invoca(es.PrintDoc, "OnPrintPage", New Printing.PrintPageEventArgs(g, New Rectangle(100, 100, 650, 900), New Rectangle(0, 0, 850, 1100), Nothing))
+                                               End Using
+                                               ' i giorni scritti a schermo contano
+                                               es.txtGiorniEstate.Text = "10"
+                                               risparmi.Add(Calcola(es))
+                                               ' tutte le ore al 100 % di portata: nessun risparmio
+                                               NelDialogo(Of FormPercentOfUsage)(Sub() es.btnPercUso.PerformClick(),
+                                                   Sub(p)
+                                                       For s = 0 To 3
+                                                           For k = 0 To 10
+                                                               p.dgvPercentuali.Rows(s).Cells(k).Value = If(k = 10, "24", "0")
+                                                           Next
+                                                       Next
+                                                       p.btnOK.PerformClick()
+                                                   End Sub)
+                                               Assert.True(SceltePercentualiUtilizzo)
+                                               Assert.Equal(24, PercentualiUtilizzo(1, 10))
+                                               risparmi.Add(Calcola(es))
+                                           End Sub)
+        Assert.True(risparmi(1) > 0)
+        Assert.True(risparmi(0) > risparmi(1), String.Join(" ", risparmi))
+        Assert.True(risparmi(2) < risparmi(1), String.Join(" ", risparmi))
+        Assert.Equal(0, risparmi(3))
+    End Sub
+
+    <Fact>
+    Public Sub RisparmioAnnuoSPEAiutoEConfrontoCosti()
+        ValutaEApriEnergySaving("SPE 026-ES", Sub(es)
+                                                  es.optWorld.Checked = True
+                                                  es.cmbCountry.SelectedItem = "Milano"
+                                                  es.txtCostoEnergia.Text = "0,15"
+                                                  Assert.True(Calcola(es) > 0)
+                                                  NelDialogo(Of FormESHelp)(Sub() es.btnInfo.PerformClick(),
+                                                      Sub(h) Assert.StartsWith("[ % di Impiego ]", h.txtHelp01.Text))
+                                                  ' per un SPE il confronto è quello dei costi
+                                                  NelDialogo(Of frmCostComp)(Sub() es.btnCompare.PerformClick(),
+                                                      Sub(cc) Assert.Equal(es.txtModelDryer.Text, cc.txtModelDryer.Text))
+                                              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ProfiloSalvatoERicaricatoRipristinaCittàPrezzoGiorniEPercentuali()
+        Dim originale = IO.File.ReadAllBytes("DryRatingConfig.xml")
+        Try
+            Using es As New EnergySaving
+                es.Show()
+                es.optWorld.Checked = True
+                es.cmbCountry.SelectedItem = "Roma"
+                es.txtCostoEnergia.Text = "0,22"
+                es.txtGiorniInverno.Text = "50"
+                PercentualiUtilizzo(2, 7) = 9
+                Assert.Equal(0, Messaggi(Sub() es.btnSaveUserProfile.PerformClick()))
+                es.cmbCountry.SelectedItem = "Tokyo"
+                es.txtCostoEnergia.Text = "0,9"
+                es.txtGiorniInverno.Text = "1"
+                PercentualiUtilizzo(2, 7) = 0
+                Assert.Equal(0, Messaggi(Sub() es.btnLoadUserProfile.PerformClick()))
+                Assert.Equal("Roma", CStr(es.cmbCountry.SelectedItem))
+                Assert.Equal("9,5", es.txtAverageAmbientTemperatureInvernale.Text)
+                Assert.Equal("0,22", es.txtCostoEnergia.Text)
+                Assert.Equal("50", es.txtGiorniInverno.Text)
+                Assert.Equal(9, PercentualiUtilizzo(2, 7))
+            End Using
+        Finally
+            IO.File.WriteAllBytes("DryRatingConfig.xml", originale)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ConfrontoConcorrenzaDaRitornoDellaDifferenzaDiPrezzoERifiutaIlCampoVuoto()
+        ESModel(0) = "PST 1000" : ESModel(1) = 10 : ESModel(2) = 4
+        indice = 1000
+        CostoEnergia = 0.15 : OreAnno = 8000
+        CostoMassimoAnnuale = 2000 : RisparmioAnnuale = 500
+        Using cmp As New EnergySaving_2
+            cmp.Show()
+            cmp.txtValori2.Text = "5000" : cmp.txtValori3.Text = "6" : cmp.txtValori4.Text = "20"
+            cmp.optYes.Checked = True
+            Assert.Equal(1, Messaggi(Sub() cmp.btnCalculate.PerformClick()))
+            Assert.Equal(Color.FromArgb(255, 221, 221).ToArgb, cmp.txtValori6.BackColor.ToArgb)
+            Assert.Equal("", cmp.txtSavingTotale.Text)
+            cmp.txtValori6.Text = "7000"
+            cmp.btnCalculate.PerformClick()
+            ' perdite di carico: 4995; consumo: 1500 × 6/4 − 1500 = 750
+            Assert.Equal("5745", cmp.txtSavingTotale.Text)
+            Assert.Equal("2000", cmp.txtDifferenza_Prezzo.Text)
+            Assert.Equal("0,35", cmp.txtPayBack.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConfrontoCostiConUnitàDiverseEPdf()
+        ESModel(0) = "SPE 026" : ESModel(1) = 3 : ESModel(2) = 5 : ESModel(7) = 600 : ESModel(8) = 3 : ESModel(11) = "1/50/230V"
+        Using cc As New frmCostComp
+            cc.Show()
+            Assert.Equal("55,0", cc.txtPotCmpAria.Text)
+            cc.TextBox7.Text = "0,15" : cc.TextBox4.Text = "8000"
+            cc.txtValoriH.Text = "3000" : cc.txtValoriC.Text = "1500" : cc.txtValori3.Text = "5,6"
+            cc.txtPortataConcorrenza.Text = "12" : cc.txtPerditeConcorrenza.Text = "20"
+            Invoca(cc.txtPerditeConcorrenza, "OnLeave", EventArgs.Empty)
+            ' 20 kPa a 12 m³/min riportati a 10 m³/min
+            Assert.Equal("14,40", cc.txtPerditeConcorrenzaNormalizzate.Text)
+            cc.btnCalculate.PerformClick()
+            Assert.Equal("6.158,40", cc.txtRisNostro.Text)
+            Assert.Equal("7.480,32", cc.txtRisConcorrenza.Text)
+            Assert.Equal("1,13", cc.txtPayBack.Text)
+            ' in mBar e kW/m³/h i costi restano gli stessi
+            cc.cmbPerditeCaricoUM.SelectedIndex = 1
+            cc.cmbEffCmpAriaUM.SelectedIndex = 1
+            Assert.Equal("30,00", cc.txtDeltaPiLanrotec.Text)
+            Assert.Equal("0,09", cc.txtEffCmpAria.Text)
+            cc.btnCalculate.PerformClick()
+            Assert.Equal("1.321,92", cc.txtDeltaCosto.Text)
+            IO.File.Delete("SPE 026.pdf")
+            cc.btnPdf.PerformClick()
+            Assert.StartsWith("%PDF", IO.File.ReadAllText("SPE 026.pdf"))
+        End Using
+    End Sub
+
+End Class

@@ -1,0 +1,181 @@
+''' <summary>
+''' Manual rating through the main form as a user does it: range, model, conditions, Calcola
+''' (btnCompute -> SceltaManuale -> SPL/NGB/PST/ZENMEREX(indice)); the unit presets and UNITMIS.
+''' </summary>
+Public Class ManualRatingTests
+
+    Public Sub New()
+        Avvio_Test.Prepara()
+    End Sub
+
+    ' Titoli dei messaggi apparsi durante le valutazioni: chiusi come farebbe l'utente.
+    Private messaggi As New List(Of String)
+
+    ' Sceglie il modello e preme Calcola dalla prima scheda (dopo un calcolo il form mostra i
+    ' risultati). Restituisce la colonna aggiunta (righe portata calcolata, temp. ingresso evaporatore,
+    ' perdita di carico, potenza assorbita, portata acqua), Nothing se nessuna colonna e' aggiunta.
+    Private Function Valuta(f As FormSelection, modello As String) As String()
+        f.SSTab1.SelectedIndex = 0
+        f.cmbModel.SelectedItem = modello
+        Dim n = f.dataResult.ColumnCount
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   For Each dlg In Application.OpenForms.Cast(Of Form).Where(Function(x) Not TypeOf x Is FormSelection).ToList()
+                                       messaggi.Add(dlg.Text)
+                                       dlg.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            f.btnCompute.PerformClick()
+        End Using
+        If f.dataResult.ColumnCount = n Then Return Nothing
+        Return {3, 6, 9, 12, 19}.Select(Function(r) CStr(f.dataResult.Rows(r).Cells(n).Value)).ToArray()
+    End Function
+
+    Private Function Campi(f As FormSelection) As String()
+        Return {f.txtAirWorkPressure.Text, f.txtTempAirIngEssic.Text, f.txtDewPoint.Text, f.txtPressAsp.Text, f.txtTempAsp.Text,
+                f.txtUMREL.Text, f.txtTempCond.Text, f.txtCoeffSporCond.Text, f.txtTempAirAcqRaffCond.Text}
+    End Function
+
+    Private Function Unita(f As FormSelection) As Integer()
+        Return {f.cmbAirFlow.SelectedIndex, f.cmbAirWorkPressure.SelectedIndex, f.cmbTempAirIngEssic.SelectedIndex, f.cmbDewPoint.SelectedIndex,
+                f.cmbPressAsp.SelectedIndex, f.cmbTempAsp.SelectedIndex, f.cmbTempCond.SelectedIndex, f.cmbCoeffSporCond.SelectedIndex,
+                f.cmbTempAirAcqRaffCond.SelectedIndex}
+    End Function
+
+    <Fact>
+    Public Sub OgniGammaRiempieUnaColonnaDiValoriCalcolati()
+        Using f As New FormSelection
+            f.Show()
+            ' all'avvio: acqua, R407C, 50 Hz, PST, condizioni ISO
+            Dim pst = Valuta(f, "PST 300")
+            f.optZENMEREX.Checked = True
+            Dim zen = Valuta(f, "ZENMEREX 170")
+            f.optR134a.Checked = True       ' aria e SPL (SPE)
+            Dim spl = Valuta(f, "SPE 018")
+            f.optSPH.Checked = True         ' GammaDryer NGB
+            Dim ngb = Valuta(f, "SPH 012")
+            For Each colonna In {pst, zen, spl, ngb}
+                Assert.NotNull(colonna)
+                Assert.True(CDbl(colonna(0)) > 0 And CDbl(colonna(1)) > 3 And CDbl(colonna(1)) < 35)
+                Assert.True(CDbl(colonna(2)) > 0 And CDbl(colonna(3)) > 0)
+            Next
+            Assert.Empty(messaggi)
+            Assert.True(CDbl(pst(4)) > 0 And CDbl(zen(4)) > 0)
+            Assert.Equal("NOT USED", spl(4))
+            Assert.Equal({"PST 300W", "ZENMEREX 170W", "SPE 018", "SPH 012"},
+                         f.dataResult.Columns.Cast(Of DataGridViewColumn).Skip(2).Select(Function(c) c.HeaderText))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LaStessaValutazioneDueVolteDaGliStessiValori()
+        Using f As New FormSelection
+            f.Show()
+            Assert.Equal(Valuta(f, "PST 300"), Valuta(f, "PST 300"))
+            ' NGB da capo (TEV come all'avvio), poi dopo una ZENMEREX, che lascia TEV = 1
+            TEV = 0
+            f.optR134a.Checked = True
+            f.optSPH.Checked = True
+            Dim ngb = Valuta(f, "SPH 012")
+            f.optR407C.Checked = True
+            f.optZENMEREX.Checked = True
+            ' a 65 °C la ZENMEREX lascia T_Ingr_Evap sopra i 35 °C della valutazione seguente
+            f.txtTempAirIngEssic.Text = "65"
+            Valuta(f, "ZENMEREX 170")
+            f.txtTempAirIngEssic.Text = "35"
+            Assert.Equal(Valuta(f, "ZENMEREX 170"), Valuta(f, "ZENMEREX 170"))
+            f.optR134a.Checked = True
+            f.optSPH.Checked = True
+            Assert.Equal(ngb, Valuta(f, "SPH 012"))
+            f.optSPL.Checked = True
+            Assert.Equal(Valuta(f, "SPE 018"), Valuta(f, "SPE 018"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnCampoVuotoOFuoriDaiLimitiDellaGammaERifiutato()
+        Using f As New FormSelection
+            f.Show()
+            ' un campo vuoto (non la portata): niente calcolo, la nota "campi non validi"
+            f.txtDewPoint.Text = ""
+            Assert.Null(Valuta(f, "PST 300"))
+            Assert.True(f.Label1.Visible)
+            f.txtDewPoint.Text = "3"
+            ' SPH (NGB) fino a 60 °C in ingresso: ControlloInput mostra il suo messaggio (in manuale) e
+            ' la valutazione si ferma senza colonna
+            f.optR134a.Checked = True
+            f.optSPH.Checked = True
+            f.txtTempAirIngEssic.Text = "61"
+            Assert.Null(Valuta(f, "SPH 012"))
+            Assert.Equal({MsgError(5)}, messaggi)
+            Assert.False(DatiCoerenti)
+            Assert.Equal(Color.FromArgb(255, 221, 221).ToArgb, f.txtTempAirIngEssic.BackColor.ToArgb)
+            ' la gamma PST arriva a 65 °C
+            messaggi.Clear()
+            f.optR407C.Checked = True
+            Assert.NotNull(Valuta(f, "PST 300"))
+            Assert.Empty(messaggi)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UNITMIS_LeStesseCondizioniInUnitaAmericaneDannoLaStessaPortata()
+        Using f As New FormSelection
+            f.Show()
+            f.optR134a.Checked = True
+            ' ISO: m³/h FAD 20 °C, bar g, °C
+            Dim iso = CDbl(Valuta(f, "SPE 018")(0))
+            f.SSTab1.SelectedIndex = 0
+            f.btnClear.PerformClick()
+            f.cmbCondtions.SelectedIndex = 3
+            f.cmbAirFlow.SelectedIndex = 4              ' Scfm @ 68°F
+            f.cmbAirWorkPressure.SelectedIndex = 3      ' psi gauge
+            f.cmbTempAirIngEssic.SelectedIndex = 1      ' °F
+            f.cmbTempAsp.SelectedIndex = 1
+            f.cmbTempAirAcqRaffCond.SelectedIndex = 1
+            f.cmbPressAsp.SelectedIndex = 5             ' f.a.s.l.
+            f.txtAirWorkPressure.Text = "101,527"       ' 7 bar g
+            f.txtTempAirIngEssic.Text = "95"
+            f.txtTempAsp.Text = "77"
+            f.txtTempAirAcqRaffCond.Text = "77"
+            Dim scfm = CDbl(Valuta(f, "SPE 018")(0))
+            Assert.Equal(7.0, PRSC, 3)
+            Assert.Equal(35.0, T_Ingr_Dryer, 6)
+            Assert.Equal(3.0, DWPC, 6)
+            Assert.Equal(25.0, T_Ambiente, 6)
+            Assert.Equal(0.0, PASPC, 6)
+            ' le due portate in Nm³/h (alle condizioni ISO la SPL mostra la portata arrotondata all'unita')
+            Assert.InRange(scfm * 1.5830967040637491 / (iso * 273.15 / 293.15), 0.99, 1.01)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OgniPresetRiempieCampiEUnitaDiMisura()
+        Using f As New FormSelection
+            f.Show()
+            ' all'avvio: acqua, 50 Hz, Nominal ISO
+            Assert.Equal({"7", "35", "3", "0", "25", "60", "40", "0,0001", "25"}, Campi(f))
+            Assert.Equal({1, 0, 0, 0, 0, 0, 0, 0, 0}, Unita(f))
+            f.opt60Hz.Checked = True
+            f.cmbCondtions.SelectedIndex = 1            ' N.A. Standard
+            Assert.Equal({"100", "100", "38", "0", "100", "60", "110", "0,000488", "85"}, Campi(f))
+            Assert.Equal({4, 3, 1, 1, 5, 1, 1, 1, 1}, Unita(f))
+            Assert.Equal({"Btu/min", "oz/scf", "gal/min", "gal/h"}, {UMHeat, UMCond, UMCondwater, UMTotal})
+            f.cmbCondtions.SelectedIndex = 2            ' Nominal PSH: m³/min, unita' di risultato invariate
+            Assert.Equal({"7", "35", "3", "0", "25", "60", "40", "0,0001", "25"}, Campi(f))
+            Assert.Equal({2, 0, 0, 0, 0, 0, 0, 0, 0}, Unita(f))
+            Assert.Equal("Btu/min", UMHeat)
+            f.txtAirWorkPressure.Text = "9"
+            f.cmbCondtions.SelectedIndex = 3            ' Free Mode lascia tutto com'e'
+            Assert.Equal("9", f.txtAirWorkPressure.Text)
+            Assert.Equal({2, 0, 0, 0, 0, 0, 0, 0, 0}, Unita(f))
+            f.opt50Hz.Checked = True
+            f.cmbCondtions.SelectedIndex = 0
+            Assert.Equal("7", f.txtAirWorkPressure.Text)
+            Assert.Equal({1, 0, 0, 0, 0, 0, 0, 0, 0}, Unita(f))
+            Assert.Equal({"kW", "gr/Nm³", "m³/h", "lt/h"}, {UMHeat, UMCond, UMCondwater, UMTotal})
+        End Using
+    End Sub
+
+End Class
