@@ -32,7 +32,10 @@ Partial Public Class FormSelection
             UNITMIS()
             If Not ControlloInput(60.0F, 30, 50, 2, 10, 3, 16.3155, -0.2, 90, 0, 50, 15, 48, 10, 58, 40, 10) Then Exit Sub
         End If
+        ' RESAFRIG sceglie il compressore da GammaDryer: in automatico la gamma scelta e' SPL
+        Dim gamma = GammaDryer : GammaDryer = "NGB"
         DryRating.NGB.CALCOLA_NGB(indice, DWPC, Dp_alta, Cond_alta)
+        GammaDryer = gamma
         If automatico = 0 Then MEMO()
     End Sub
 
