@@ -1584,21 +1584,4 @@ Partial Public Class FormStampa
         Loop
 
     End Sub
-
-    ' Apre il PDF con il visualizzatore del desktop. Mono (6.8) non passa i documenti a xdg-open:
-    ' Process.Start lancia "Access denied", per cui xdg-open si chiama per nome.
-    Private Sub ApriPdf(ByVal nomefile As String)
-        Try
-            Process.Start(nomefile)
-        Catch ex As System.ComponentModel.Win32Exception
-            Process.Start("xdg-open", """" & nomefile & """")
-        End Try
-    End Sub
-
-    ' Il logo passa a PDFsharp come stream PNG
-    Private Function PngStream(ByVal img As Image) As MemoryStream
-        PngStream = New MemoryStream
-        img.Save(PngStream, System.Drawing.Imaging.ImageFormat.Png)
-        PngStream.Position = 0
-    End Function
 End Class

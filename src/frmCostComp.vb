@@ -673,20 +673,13 @@ Public Class frmCostComp
         document.Save(fileName)
 
         ' ...and start a viewer.
-        Process.Start(fileName)
+        ApriPdf(fileName)
 
         Dim stringFormat As New StringFormat()
         stringFormat.LineAlignment = StringAlignment.Near
         stringFormat.Alignment = StringAlignment.Center
 
     End Sub
-
-    ' Il logo passa a PDFsharp come stream PNG
-    Private Function PngStream(ByVal img As Image) As MemoryStream
-        PngStream = New MemoryStream
-        img.Save(PngStream, System.Drawing.Imaging.ImageFormat.Png)
-        PngStream.Position = 0
-    End Function
 
     Private Sub TraduciForm()
         Try
