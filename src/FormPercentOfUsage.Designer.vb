@@ -37,7 +37,7 @@ Partial Class FormPercentOfUsage
         Me.lblOreGiorno.Name = "lblOreGiorno"
         Me.lblOreGiorno.Size = New System.Drawing.Size(300, 15)
         Me.lblOreGiorno.TabIndex = 0
-        Me.lblOreGiorno.Text = "Ore al giorno per % di portata / Hours a day at % of flow"
+        Me.lblOreGiorno.Text = "Ore al giorno per % di portata"
         '
         'dgvPercentuali
         '
@@ -90,7 +90,7 @@ Partial Class FormPercentOfUsage
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "FormPercentOfUsage"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "% di uso"
+        Me.Text = "% di impiego"
         CType(Me.dgvPercentuali, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -6,7 +6,7 @@
 Public Class FormPercentOfUsage
 
     Private Sub FormPercentOfUsage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = programma & " - " & "% of use"
+        Me.Text = programma & " - " & "% di impiego"
 
         ' una colonna per ogni passo di portata, una riga per trimestre
         For passo = 0 To 10
