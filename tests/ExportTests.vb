@@ -12,7 +12,7 @@ Imports PdfSharp.Pdf.Content.Objects
 ''' </summary>
 Public Class ExportTests
 
-    Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "ExportTests")
+    Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "ExportTests" & Process.GetCurrentProcess.Id)
 
     Public Sub New()
         Avvio_Test.Prepara()
