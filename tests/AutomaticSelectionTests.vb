@@ -18,18 +18,7 @@ Public Class AutomaticSelectionTests
         f.txtAirFlow.Text = portata
         ' un nuovo avvio parte in selezione manuale: chiuso il form, i test seguenti partono cosi'
         AddHandler f.Disposed, Sub() automatico = 0
-        Dim messaggi As New List(Of String)
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   For Each dlg In Application.OpenForms.Cast(Of Form).Where(Function(x) Not TypeOf x Is FormSelection).ToList()
-                                       messaggi.Add(dlg.GetType.Name)
-                                       dlg.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            f.btnCompute.PerformClick()
-        End Using
-        Return messaggi
+        Return CalcolaChiudendoDialoghi(f, Function(dlg) dlg.GetType.Name)
     End Function
 
     <Fact>

@@ -19,4 +19,21 @@ Public Module Avvio_Test
         avviato = True
     End Sub
 
+    ' Preme Calcola e chiude, come farebbe l'utente, ogni finestra che si apre sopra il form
+    ' principale; rende la descrizione di ciascuna.
+    Public Function CalcolaChiudendoDialoghi(f As FormSelection, descrivi As Func(Of Form, String)) As List(Of String)
+        Dim chiusi As New List(Of String)
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   For Each dlg In Application.OpenForms.Cast(Of Form).Where(Function(x) Not TypeOf x Is FormSelection).ToList()
+                                       chiusi.Add(descrivi(dlg))
+                                       dlg.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            f.btnCompute.PerformClick()
+        End Using
+        Return chiusi
+    End Function
+
 End Module

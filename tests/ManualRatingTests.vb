@@ -18,16 +18,7 @@ Public Class ManualRatingTests
         f.SSTab1.SelectedIndex = 0
         f.cmbModel.SelectedItem = modello
         Dim n = f.dataResult.ColumnCount
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   For Each dlg In Application.OpenForms.Cast(Of Form).Where(Function(x) Not TypeOf x Is FormSelection).ToList()
-                                       messaggi.Add(dlg.Text)
-                                       dlg.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            f.btnCompute.PerformClick()
-        End Using
+        messaggi.AddRange(CalcolaChiudendoDialoghi(f, Function(dlg) dlg.Text))
         If f.dataResult.ColumnCount = n Then Return Nothing
         Return {3, 6, 9, 12, 19}.Select(Function(r) CStr(f.dataResult.Rows(r).Cells(n).Value)).ToArray()
     End Function
