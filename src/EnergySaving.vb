@@ -272,7 +272,7 @@ Public Class EnergySaving
             UMREL = 100
             ' Pass is zeroed before the call and read right after it as this season's result.
             Pass = 0
-            CALCOLA_PST(indice, 3, 0, 0, 0)
+            CALCOLA_PST(IndiceModello, 3, 0, 0, 0)
             ' Pass 1720 gives 2.
             P_max_invernale_H = Pass / 860  ' calcolo della potenza massima giornaliera invernale in kw/h 
             '---            
@@ -295,7 +295,7 @@ Public Class EnergySaving
                 If PercentualiUtilizzo(0, i) > 0 Then
                     PercentINV = CDbl(PercentualiUtilizzo(0, i))
                     Dim K As Integer = i * 10
-                    prodInverno = P_max_invernale_H * P_equivalente_Perc_PST(indice, K) / 100
+                    prodInverno = P_max_invernale_H * P_equivalente_Perc_PST(IndiceModello, K) / 100
                     ' The saving per load step is the power not drawn, times that step's usage,
                     ' times the price. Example: P_max 2, step 50% (76.46%), usage 4 and price 0.2
                     ' give (2 − 1.529) × 4 × 0.2 ≈ 0.38 per day.
@@ -339,7 +339,7 @@ Public Class EnergySaving
             '---
             UMREL = 100
             Pass = 0
-            CALCOLA_PST(indice, 3, 0, 0, 0)
+            CALCOLA_PST(IndiceModello, 3, 0, 0, 0)
             P_max_primaverile_H = Pass / 860 ' calcolo della potenza massima giornaliera per la primavera 
             '---
 
@@ -358,7 +358,7 @@ Public Class EnergySaving
                 If PercentualiUtilizzo(1, i) > 0 Then
                     PercentPRI = CDbl(PercentualiUtilizzo(1, i))
                     Dim K As Integer = i * 10
-                    prodPrimaverile = P_max_primaverile_H * P_equivalente_Perc_PST(indice, K) / 100
+                    prodPrimaverile = P_max_primaverile_H * P_equivalente_Perc_PST(IndiceModello, K) / 100
                     P = (P_max_primaverile_H - prodPrimaverile) * PercentPRI * (CostoEnergia)
                     If P < 0 Then
                         P = 0
@@ -391,7 +391,7 @@ Public Class EnergySaving
             '---
             UMREL = 100
             Pass = 0
-            CALCOLA_PST(indice, 3, 0, 0, 0)
+            CALCOLA_PST(IndiceModello, 3, 0, 0, 0)
             P_max_estiva_H = Pass / 860
             '---
 
@@ -410,7 +410,7 @@ Public Class EnergySaving
                 If PercentualiUtilizzo(2, i) > 0 Then
                     PercentEST = CDbl(PercentualiUtilizzo(2, i))
                     Dim K As Integer = i * 10
-                    prodEstivo = P_max_estiva_H * P_equivalente_Perc_PST(indice, K) / 100
+                    prodEstivo = P_max_estiva_H * P_equivalente_Perc_PST(IndiceModello, K) / 100
                     P = (P_max_estiva_H - prodEstivo) * PercentEST * CostoEnergia
                     If P < 0 Then
                         P = 0
@@ -444,7 +444,7 @@ Public Class EnergySaving
             '---
             UMREL = 100
             Pass = 0
-            CALCOLA_PST(indice, 3, 0, 0, 0)
+            CALCOLA_PST(IndiceModello, 3, 0, 0, 0)
             P_max_autunnale_H = Pass / 860
             '---
 
@@ -463,7 +463,7 @@ Public Class EnergySaving
                 If PercentualiUtilizzo(3, i) > 0 Then
                     PercentAUT = CDbl(PercentualiUtilizzo(3, i))
                     Dim K As Integer = i * 10
-                    ProdAutunnale = P_max_autunnale_H * P_equivalente_Perc_PST(indice, K) / 100
+                    ProdAutunnale = P_max_autunnale_H * P_equivalente_Perc_PST(IndiceModello, K) / 100
                     P = (P_max_autunnale_H - ProdAutunnale) * PercentAUT * CostoEnergia
                     If P < 0 Then
                         P = 0
@@ -561,7 +561,7 @@ Public Class EnergySaving
                 T_Asp_Compr_Aria = T_Ambiente + 10
                 T_Ingr_Dryer = T_Ambiente + 10
 
-                Calcola_SPL(indice, 0, False)
+                Calcola_SPL(IndiceModello, 0, False)
                 ' For each season, the power Calcola_SPL leaves in Pot_ass_compress_Calcolata_kW
                 ' replaces the model value before it is used.
                 MaxCoeffDiRid = Pot_ass_compress_Calcolata_kW
@@ -862,6 +862,8 @@ Public Class EnergySaving
 
     End Sub
     Private Sub PrintDoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDoc.PrintPage
+        ' Mono stampa in punti (1/72"), non in centesimi di pollice come Windows: stessa pagina con la scala 0,72
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
 
         Dim xPos As Int32 = e.MarginBounds.X
         Dim yPos As Int32 = e.MarginBounds.Y

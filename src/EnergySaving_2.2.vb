@@ -76,7 +76,7 @@ Public Class EnergySaving_2
         EnergySaving_Compet = optYes.Checked
 
         ' Example: IndiceModello 1000 gives LitriAria 100 and PiLanrotec Int(555.6) = 555.
-        LitriAria = indice / 10
+        LitriAria = IndiceModello / 10
         PiLanrotec = Int(LitriAria / 0.18)
 
         ' 1 psi is 6.89476 kPa. Both pressures are converted together so they stay in one unit.
@@ -202,6 +202,8 @@ Public Class EnergySaving_2
     ''' logo file therefore leaves the page without a logo.
     ''' </summary>
     Private Sub PrintDoc_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDoc.PrintPage
+        ' Mono stampa in punti (1/72"), non in centesimi di pollice come Windows: stessa pagina con la scala 0,72
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
         On Error Resume Next
         Dim x As Integer = e.MarginBounds.X
         Dim y As Integer = e.MarginBounds.Y

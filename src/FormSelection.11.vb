@@ -129,7 +129,7 @@ Partial Public Class FormSelection
             dataResult.Rows(10).Cells(dataResult.Columns.Count - 1).Value = MyListOfDryerGen.Item(i).TypeRaff
             dataResult.Rows(11).Cells(dataResult.Columns.Count - 1).Value = Format(MyListOfDryerGen.Item(i).TempFluidRaffrCond, "0.00")
             dataResult.Rows(12).Cells(dataResult.Columns.Count - 1).Value = Format(MyListOfDryerGen.Item(i).Pass, "0.00")
-            dataResult.Rows(13).Cells(dataResult.Columns.Count - 1).Value = Format(MyListOfDryerGen.Item(i).ReqCondCapacity, "0.00")
+            dataResult.Rows(13).Cells(dataResult.Columns.Count - 1).Value = Format(MyListOfDryerGen.Item(i).ReqCondCapacity * Conv_Btu, "0.00")
             ' Only Conv_Oz = 1 uses two decimals; any other factor shows three.
             If Conv_Oz = 1 Then
                 dataResult.Rows(14).Cells(dataResult.Columns.Count - 1).Value = Format(MyListOfDryerGen.Item(i).UASP * 10000 * Conv_Oz / 10000, "###0.00")

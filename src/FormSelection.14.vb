@@ -15,6 +15,7 @@ Partial Public Class FormSelection
         optSPH.Enabled = False
         optPST.Enabled = False
         optPSH.Enabled = False
+        optZENMEREX.Enabled = False
         If AIR = 1 And HERTZ50 = 1 And R407 = 1 Then
             optPSH.Enabled = True : optPST.Enabled = True
         End If
@@ -62,7 +63,7 @@ Partial Public Class FormSelection
                     optSPH.Enabled = True
                     optSPL.Enabled = True
                 End If
-            Case "SPH"
+            Case "NGB"
                 cmbModel.Text = "(none)"
                 cmbModel.Items.Clear()
 
@@ -292,6 +293,7 @@ Partial Public Class FormSelection
         optSPH.Visible = False
         optPST.Visible = True
         optPSH.Visible = False
+        optZENMEREX.Visible = False
 
         ' Each combination sets both SPL and PST Enabled. Nothing disables them first, so when no
         ' combination matches, the previous Enabled state is kept.

@@ -4,12 +4,14 @@ Partial Public Class FormSelection
     Private Sub Gamme_TALSANOR()
         optSPH.Enabled = False
         optPSH.Enabled = False
+        optZENMEREX.Enabled = False
         If HERTZ50 = 1 Then
         Else
 
         End If
-        ' These lines only disable options and never enable them again, so an option turned off
-        ' here stays off until other code enables it.
+        ' SPE and PST start enabled on every call, and these lines turn off the ones the fluid and
+        ' refrigerant rule out.
+        optSPL.Enabled = True : optPST.Enabled = True
         If AIR = 0 Then optSPL.Enabled = False
         If R407 = 1 Then optSPL.Enabled = False
 

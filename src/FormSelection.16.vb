@@ -59,7 +59,8 @@ Partial Public Class FormSelection
         If automatico = 0 Then
             UASP = 999
             UNITMIS()
-            If Not ControlloInput(65, 30, 50, 2, 10, 3, 50, -0.2, 50, 0, 50, 15, 48, 10, 58, 40, 10) Then Exit Sub
+            DryRating.PSH.MODELLI_PSH(indice, TEV, MODCP, PA, PR)     ' PressioneMax del modello
+            If Not ControlloInput(65, 30, DryRating.PSH.PressioneMax, 2, 10, 3, 50, -0.2, 50, 0, 50, 15, 48, 10, 58, 40, 10) Then Exit Sub
         End If
         DryRating.PSH.CALCOLA_PSH(indice, DWPC, Dp_alta, Cond_alta)
         If automatico = 0 Then MEMO()

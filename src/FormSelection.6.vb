@@ -68,7 +68,7 @@ Partial Public Class FormSelection
         dataResult.Rows(10).Cells(dataResult.Columns.Count - 1).Value = ESSICCATORE_SELEZIONATO.TypeRaff
         dataResult.Rows(11).Cells(dataResult.Columns.Count - 1).Value = Format(ESSICCATORE_SELEZIONATO.TempFluidRaffrCond, "0.00")
         dataResult.Rows(12).Cells(dataResult.Columns.Count - 1).Value = Format(ESSICCATORE_SELEZIONATO.Pass, "0.00")
-        dataResult.Rows(13).Cells(dataResult.Columns.Count - 1).Value = Format(ESSICCATORE_SELEZIONATO.ReqCondCapacity, "0.00")
+        dataResult.Rows(13).Cells(dataResult.Columns.Count - 1).Value = Format(ESSICCATORE_SELEZIONATO.ReqCondCapacity * Conv_Btu, "0.00")
 
         ' With Conv_Oz = 1 the values show two decimals, otherwise three.
         If Conv_Oz = 1 Then
@@ -163,6 +163,9 @@ Partial Public Class FormSelection
             Exit Sub
         End If
 
+
+        ' Mono non solleva CurrentCellDirtyStateChanged al clic su una casella: la spunta si registra qui
+        If e.RowIndex = 28 Then dataResult.CommitEdit(DataGridViewDataErrorContexts.Commit)
 
         ' Row 29 holds the "€" button that opens the cost comparison.
         If e.RowIndex = 29 Then DataGridView1_ButtonClick(sender, e)
@@ -280,6 +283,7 @@ Partial Public Class FormSelection
         ESModel(4) = (MyListOfDryerTable(e.ColumnIndex - 2).PRS)
         ESModel(5) = (MyListOfDryerTable(e.ColumnIndex - 2).DWP)
         ESModel(6) = (MyListOfDryerTable(e.ColumnIndex - 2).TING)
+        IndiceModello = MyListOfDryerTable(e.ColumnIndex - 2).Indice
 
         ' Substring throws if the model name is shorter than three characters.
         Dim serie As String = ESModel(0).ToString.Substring(0, 3)

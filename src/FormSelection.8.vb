@@ -230,7 +230,7 @@ Partial Public Class FormSelection
                             test = PRSC > 14 And PRSC <= 40
                             If test Then
                                 'aggiornamento 2020
-                                test = (i2 >= 77 And (i2 <= 80) And (AIR = 1) And (R134 = 1) And _
+                                test = (i2 >= 74 And (i2 <= 77) And (AIR = 1) And (R134 = 1) And _
                                          ControlloInput(60.0F, 30, 16.0F, 2, 10, 3, 16.3155, -0.2, 90, 0, 50, 15, 48, 10, 58, 40, 10))
 
                                 If test Then

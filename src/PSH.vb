@@ -3,7 +3,8 @@ Module PSH
     ' (kcal/h·K) per Flow^0.8, SEZD the air passage section for the pressure drop, PressioneMax the
     ' highest working pressure of the model (barg); CondA-CondD and SSCOND describe the water
     ' condenser of the models that are offered water cooled.
-    Dim UAAA, UAEV, SEZD, PressioneMax As Double
+    Dim UAAA, UAEV, SEZD As Double
+    Public PressioneMax As Double
     Dim CondA, CondB, CondC, CondD, SSCOND As Double
 
     Sub CaratteristichePSH(ByVal IndiceModello)

@@ -487,7 +487,7 @@ Module SPL
                         Else
                             Modello = "ASD5"
                         End If
-                    Case "TALSANOR_EU", "TALSANOR_US", "TALSANOR_AUS"
+                    Case "TALSANOR", "TALSANOR_US", "TALSANOR_AUS"
                         If HERTZ50 = 1 Then
                             Modello = "F2HS"
                         Else
@@ -561,7 +561,13 @@ Module SPL
                         Else
                             Modello = "ASD10"
                         End If
-                    Case "TALSANOR_EU", "TALSANOR_US", "TALSANOR_AUS"
+                    Case "SOLVOTIA_BRAMERIX"
+                        If HERTZ50 = 1 Then
+                            Modello = "GDD4HS"
+                        Else
+                            Modello = "GDD10HS"
+                        End If
+                    Case "TALSANOR", "TALSANOR_US", "TALSANOR_AUS"
                         If HERTZ50 = 1 Then
                             Modello = "F4HS"
                         Else
@@ -639,7 +645,13 @@ Module SPL
                         Else
                             Modello = "ASD15"
                         End If
-                    Case "TALSANOR_EU", "TALSANOR_US", "TALSANOR_AUS"
+                    Case "SOLVOTIA_BRAMERIX"
+                        If HERTZ50 = 1 Then
+                            Modello = "GDD6HS"
+                        Else
+                            Modello = "GDD15HS"
+                        End If
+                    Case "TALSANOR", "TALSANOR_US", "TALSANOR_AUS"
                         If HERTZ50 = 1 Then
                             Modello = "F6HS"
                         Else
@@ -717,7 +729,13 @@ Module SPL
                         Else
                             Modello = "ASD25"
                         End If
-                    Case "TALSANOR_EU", "TALSANOR_US", "TALSANOR_AUS"
+                    Case "SOLVOTIA_BRAMERIX"
+                        If HERTZ50 = 1 Then
+                            Modello = "GDD9HS"
+                        Else
+                            Modello = "GDD25HS"
+                        End If
+                    Case "TALSANOR", "TALSANOR_US", "TALSANOR_AUS"
                         If HERTZ50 = 1 Then
                             Modello = "F9HS"
                         Else
@@ -789,7 +807,13 @@ Module SPL
                         Else
                             Modello = "ASD35"
                         End If
-                    Case "TALSANOR_EU", "TALSANOR_US", "TALSANOR_AUS"
+                    Case "SOLVOTIA_BRAMERIX"
+                        If HERTZ50 = 1 Then
+                            Modello = "GDD12HS"
+                        Else
+                            Modello = "GDD35HS"
+                        End If
+                    Case "TALSANOR", "TALSANOR_US", "TALSANOR_AUS"
                         If HERTZ50 = 1 Then
                             Modello = "F12HS"
                         Else
@@ -861,7 +885,13 @@ Module SPL
                         Else
                             Modello = "ASD50"
                         End If
-                    Case "TALSANOR_EU", "TALSANOR_US", "TALSANOR_AUS"
+                    Case "SOLVOTIA_BRAMERIX"
+                        If HERTZ50 = 1 Then
+                            Modello = "GDD18HS"
+                        Else
+                            Modello = "GDD50HS"
+                        End If
+                    Case "TALSANOR", "TALSANOR_US", "TALSANOR_AUS"
                         If HERTZ50 = 1 Then
                             Modello = "F18HS"
                         Else
@@ -933,7 +963,13 @@ Module SPL
                         Else
                             Modello = "ASD75"
                         End If
-                    Case "TALSANOR_EU", "TALSANOR_US", "TALSANOR_AUS"
+                    Case "SOLVOTIA_BRAMERIX"
+                        If HERTZ50 = 1 Then
+                            Modello = "GDD24HS"
+                        Else
+                            Modello = "GDD75HS"
+                        End If
+                    Case "TALSANOR", "TALSANOR_US", "TALSANOR_AUS"
                         If HERTZ50 = 1 Then
                             Modello = "F24HS"
                         Else
@@ -1005,7 +1041,13 @@ Module SPL
                         Else
                             Modello = "ASD100"
                         End If
-                    Case "TALSANOR_EU", "TALSANOR_US", "TALSANOR_AUS"
+                    Case "SOLVOTIA_BRAMERIX"
+                        If HERTZ50 = 1 Then
+                            Modello = "GDD30HS"
+                        Else
+                            Modello = "GDD100HS"
+                        End If
+                    Case "TALSANOR", "TALSANOR_US", "TALSANOR_AUS"
                         If HERTZ50 = 1 Then
                             Modello = "F30HS"
                         Else
@@ -1077,7 +1119,13 @@ Module SPL
                         Else
                             Modello = "ASD100"
                         End If
-                    Case "TALSANOR_EU", "TALSANOR_US", "TALSANOR_AUS"
+                    Case "SOLVOTIA_BRAMERIX"
+                        If HERTZ50 = 1 Then
+                            Modello = "GDD39HS"
+                        Else
+                            Modello = "GDD125HS"
+                        End If
+                    Case "TALSANOR", "TALSANOR_US", "TALSANOR_AUS"
                         If HERTZ50 = 1 Then
                             Modello = "F30HS"
                         Else
@@ -1153,7 +1201,13 @@ Module SPL
                         Else
                             Modello = "ASD150"
                         End If
-                    Case "TALSANOR_EU", "TALSANOR_US", "TALSANOR_AUS"
+                    Case "SOLVOTIA_BRAMERIX"
+                        If HERTZ50 = 1 Then
+                            Modello = "GDD49HS"
+                        Else
+                            Modello = "GDD150HS"
+                        End If
+                    Case "TALSANOR", "TALSANOR_US", "TALSANOR_AUS"
                         If HERTZ50 = 1 Then
                             Modello = "F49HS"
                         Else
@@ -1226,7 +1280,13 @@ Module SPL
                         Else
                             Modello = "ASD175"
                         End If
-                    Case "TALSANOR_EU", "TALSANOR_US", "TALSANOR_AUS"
+                    Case "SOLVOTIA_BRAMERIX"
+                        If HERTZ50 = 1 Then
+                            Modello = "GDD59HS"
+                        Else
+                            Modello = "GDD175HS"
+                        End If
+                    Case "TALSANOR", "TALSANOR_US", "TALSANOR_AUS"
                         If HERTZ50 = 1 Then
                             Modello = "F59HS"
                         Else
@@ -1299,7 +1359,7 @@ Module SPL
                         Else
                             Modello = "ASD175"
                         End If
-                    Case "TALSANOR_EU", "TALSANOR_US", "TALSANOR_AUS"
+                    Case "TALSANOR", "TALSANOR_US", "TALSANOR_AUS"
                         If HERTZ50 = 1 Then
                             Modello = "F59HS"
                         Else
@@ -1375,7 +1435,7 @@ Module SPL
                         Else
                             Modello = "ASD175"
                         End If
-                    Case "TALSANOR_EU", "TALSANOR_US", "TALSANOR_AUS"
+                    Case "TALSANOR", "TALSANOR_US", "TALSANOR_AUS"
                         If HERTZ50 = 1 Then
                             Modello = "F59HS"
                         Else

@@ -46,6 +46,20 @@ Public Class AutomaticSelectionTests
     End Sub
 
     <Fact>
+    Public Sub Sopra14BarConR134aLeSPHUnaVoltaCiascunaConISuoiDati()
+        Using f As New FormSelection
+            f.Show()
+            f.optR134a.Checked = True
+            f.txtAirWorkPressure.Text = "15"
+            Assert.Empty(SelezioneAutomatica(f, "214"))
+            Assert.Equal({"SPH 018", "SPE 032", "SPE 040"}, MyListOfDryerTable.Select(Function(d) d.Modello))
+            ' la SPH 018 con la sua portata, non quella richiesta
+            Assert.Equal(124.4, MyListOfDryerTable(0).FlowCalcolato, 1)
+            Assert.True(MyListOfDryerTable(1).FlowCalcolato < MyListOfDryerTable(2).FlowCalcolato)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnModelloFuoriDal60PercentoNonEElencato()
         Using f As New FormSelection
             ' oltre il 160 % del modello piu' grande: il messaggio del programma, nessuna colonna

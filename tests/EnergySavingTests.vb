@@ -12,18 +12,22 @@ Public Class EnergySavingTests
         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
     End Sub
 
-    ' Valuta il modello a mano (condizioni ISO) e apre l'energy saving dalla riga 0 della griglia.
-    Private Shared Sub ValutaEApriEnergySaving(modello As String, lavoro As Action(Of EnergySaving))
+    ' Valuta i modelli a mano (condizioni ISO) e apre l'energy saving dalla riga 0 della colonna del
+    ' primo, come il clic dell'utente.
+    Private Shared Sub ValutaEApriEnergySaving(modelli As String(), lavoro As Action(Of EnergySaving))
         Using sel As New FormSelection
             sel.Show()
             sel.optAria.Checked = True
-            If modello.StartsWith("SPE") Then
+            If modelli(0).StartsWith("SPE") Then
                 sel.optR134a.Checked = True
                 sel.optSPL.Checked = True
             End If
-            sel.cmbModel.SelectedItem = modello
             MyListOfDryerTable.Clear()
-            sel.btnCompute.PerformClick()
+            For Each modello In modelli
+                sel.SSTab1.SelectedIndex = 0
+                sel.cmbModel.SelectedItem = modello
+                sel.btnCompute.PerformClick()
+            Next
             sel.dataResult.CurrentCell = sel.dataResult.Rows(0).Cells(2)
             NelDialogo(Sub() Invoca(sel, "dataResult_CellContentClick", sel.dataResult, New DataGridViewCellEventArgs(2, 0)), lavoro)
         End Using
@@ -91,7 +95,10 @@ Public Class EnergySavingTests
     <Fact>
     Public Sub RisparmioAnnuoPSTSegueCittàGiorniEPercentualiDiUso()
         Dim risparmi As New List(Of Integer)
-        ValutaEApriEnergySaving("PST 260", Sub(es)
+        ' con la PST 520 valutata dopo: la colonna cliccata, non l'ultimo modello scelto
+        ValutaEApriEnergySaving({"PST 260", "PST 520"}, Sub(es)
+                                               ' il profilo fornito apre su una città: si calcola subito
+                                               risparmi.Add(Calcola(es))
                                                es.txtCostoEnergia.Text = "0,15"
                                                es.optWorld.Checked = True
                                                es.cmbCountry.SelectedItem = "Dubai"
@@ -121,15 +128,17 @@ Public Class EnergySavingTests
                                                Assert.Equal(24, PercentualiUtilizzo(1, 10))
                                                risparmi.Add(Calcola(es))
                                            End Sub)
-        Assert.True(risparmi(1) > 0)
-        Assert.True(risparmi(0) > risparmi(1), String.Join(" ", risparmi))
-        Assert.True(risparmi(2) < risparmi(1), String.Join(" ", risparmi))
-        Assert.Equal(0, risparmi(3))
+        Assert.True(risparmi(0) > 0)
+        Assert.Equal(332, risparmi(1))                ' PST 260 a Dubai
+        Assert.True(risparmi(2) > 0)
+        Assert.True(risparmi(1) > risparmi(2), String.Join(" ", risparmi))
+        Assert.True(risparmi(3) < risparmi(2), String.Join(" ", risparmi))
+        Assert.Equal(0, risparmi(4))
     End Sub
 
     <Fact>
     Public Sub RisparmioAnnuoSPEAiutoEConfrontoCosti()
-        ValutaEApriEnergySaving("SPE 026-ES", Sub(es)
+        ValutaEApriEnergySaving({"SPE 026-ES"}, Sub(es)
                                                   es.optWorld.Checked = True
                                                   es.cmbCountry.SelectedItem = "Milano"
                                                   es.txtCostoEnergia.Text = "0,15"
@@ -173,7 +182,7 @@ Public Class EnergySavingTests
     <Fact>
     Public Sub ConfrontoConcorrenzaDaRitornoDellaDifferenzaDiPrezzoERifiutaIlCampoVuoto()
         ESModel(0) = "PST 1000" : ESModel(1) = 10 : ESModel(2) = 4
-        indice = 1000
+        IndiceModello = 1000
         CostoEnergia = 0.15 : OreAnno = 8000
         CostoMassimoAnnuale = 2000 : RisparmioAnnuale = 500
         Using cmp As New EnergySaving_2

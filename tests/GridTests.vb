@@ -35,6 +35,32 @@ Public Class GridTests
         End Using
     End Sub
 
+    ' Il clic del mouse sulla casella di una colonna: spunta e la toglie, e la spunta conta subito
+    ' (Mono non solleva CurrentCellDirtyStateChanged, solo CellContentClick).
+    <Fact>
+    Public Sub LaCasellaCliccataEContataSubito()
+        Using f As New FormSelection
+            AutomaticSelectionTests.SelezioneAutomatica(f, "500")     ' PST 075, 095, 120
+            Dim griglia = f.dataResult
+            griglia.FirstDisplayedScrollingRowIndex = 28
+            Dim centro = griglia.GetCellDisplayRectangle(3, 28, False)
+            Dim clic = New MouseEventArgs(MouseButtons.Left, 1, centro.X + centro.Width \ 2, centro.Y + centro.Height \ 2, 0)
+            Dim premi = Sub()
+                            Invoca(griglia, "OnMouseDown", clic)
+                            Invoca(griglia, "OnMouseUp", clic)
+                            Invoca(griglia, "OnMouseClick", clic)
+                        End Sub
+            premi()
+            Assert.Equal({False, True, False}, Spunte(f))
+            premi()
+            Assert.Equal({False, False, False}, Spunte(f))
+        End Using
+    End Sub
+
+    Private Shared Sub Invoca(oggetto As Object, metodo As String, ParamArray argomenti As Object())
+        oggetto.GetType.GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oggetto, argomenti)
+    End Sub
+
     <Fact>
     Public Sub UnaNuovaValutazioneNonTogliLeSpunteDelleAltre()
         Using f As New FormSelection

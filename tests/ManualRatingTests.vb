@@ -111,6 +111,61 @@ Public Class ManualRatingTests
     End Sub
 
     <Fact>
+    Public Sub SottoNAStandardLaCapacitaDelCondensatoreEInBtuMin()
+        Using f As New FormSelection
+            f.Show()
+            f.cmbCondtions.SelectedIndex = 1    ' N.A. Standard
+            Valuta(f, "PST 300")                ' acqua: PST 300W
+            Assert.Equal("Btu/min", f.dataResult.Rows(13).Cells(1).Value)
+            Assert.InRange(CDbl(f.dataResult.Rows(13).Cells(2).Value) / ESSICCATORE_SELEZIONATO.ReqCondCapacity, 56.8, 56.95)
+        End Using
+    End Sub
+
+    ' Gli altri marchi (BRAND nel .config): le loro gamme e i loro nomi di modello.
+    <Fact>
+    Public Sub GliAltriMarchiValutanoConIlNomeDelMarchio()
+        Dim intestazioni = Function(f As FormSelection) f.dataResult.Columns.Cast(Of DataGridViewColumn).Skip(2).Select(Function(c) c.HeaderText)
+        Dim marchio = BRAND
+        ' avvio con il marchio, poi aria e R134a
+        Dim apri = Function(altro As String)
+                       BRAND = altro
+                       Dim f As New FormSelection
+                       f.Show()
+                       f.optAria.Checked = True
+                       f.optR134a.Checked = True
+                       Return f
+                   End Function
+        Try
+            Using f = apri("SOLVOTIA_BRAMERIX")
+                Assert.False(f.optZENMEREX.Visible)
+                f.optSPL.Checked = True
+                Valuta(f, "GDD18HS")
+                Assert.Equal({"GDD18HS"}, intestazioni(f))
+            End Using
+            Using f = apri("TALSANOR")
+                Assert.False(f.optZENMEREX.Enabled)
+                Assert.False(f.optPST.Enabled)
+                f.optSPL.Checked = True
+                Valuta(f, "F12HS")
+                Assert.Equal({"F12HS"}, intestazioni(f))
+                ' di nuovo R407C: la PST torna selezionabile, la SPE no
+                f.optR407C.Checked = True
+                Assert.True(f.optPST.Enabled)
+                Assert.False(f.optSPL.Enabled)
+            End Using
+            Using f = apri("PRISAVEL")
+                f.optSPH.Checked = True
+                Assert.Equal({"DH4", "DH6", "DH12", "DH22"}, f.cmbModel.Items.Cast(Of String))
+                Valuta(f, "DH12")
+                Assert.Equal({"DH 012"}, intestazioni(f))
+            End Using
+            Assert.Empty(messaggi)
+        Finally
+            BRAND = marchio
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UNITMIS_LeStesseCondizioniInUnitaAmericaneDannoLaStessaPortata()
         Using f As New FormSelection
             f.Show()

@@ -7,13 +7,16 @@ Public Class PSHTests
         Avvio_Test.Prepara()
     End Sub
 
+    ' Titoli dei messaggi apparsi durante le valutazioni: chiusi come farebbe l'utente.
+    Private messaggi As New List(Of String)
+
     ' Sceglie il modello e preme Calcola; restituisce le righe portata calcolata, temperatura uscita
     ' dryer e portata acqua della colonna aggiunta, Nothing se nessuna colonna e' aggiunta.
     Private Function Valuta(f As FormSelection, modello As String) As String()
         f.SSTab1.SelectedIndex = 0
         f.cmbModel.SelectedItem = modello
         Dim n = f.dataResult.ColumnCount
-        f.btnCompute.PerformClick()
+        messaggi.AddRange(CalcolaChiudendoDialoghi(f, Function(dlg) dlg.Text))
         If f.dataResult.ColumnCount = n Then Return Nothing
         Return {3, 8, 19}.Select(Function(r) CStr(f.dataResult.Rows(r).Cells(n).Value)).ToArray()
     End Function
@@ -52,11 +55,14 @@ Public Class PSHTests
         Using f = ApriPSH(New FormSelection)
             ' 45 bar: nei limiti della gamma (50 bar), oltre i 40 bar dei modelli fino alla PSH 630
             f.txtAirWorkPressure.Text = "45"
-            Dim p800 = Valuta(f, "PSH 800")
-            Assert.True(DatiCoerenti And CDbl(p800(0)) > 0)
-            Valuta(f, "PSH 630")
+            Dim p1000 = Valuta(f, "PSH 1000")
+            Assert.True(DatiCoerenti And CDbl(p1000(0)) > 0)
+            Assert.Empty(messaggi)
+            ' la PSH 065 (40 bar): il messaggio della pressione massima, nessuna colonna
+            Assert.Null(Valuta(f, "PSH 065"))
+            Assert.Equal({MsgError(9)}, messaggi)
             Assert.False(DatiCoerenti)
-            Assert.Equal(0.0, Flow)
+            Assert.Equal({"PSH 1000"}, f.dataResult.Columns.Cast(Of DataGridViewColumn).Skip(2).Select(Function(c) c.HeaderText))
         End Using
     End Sub
 
