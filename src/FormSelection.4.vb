@@ -328,6 +328,7 @@ Partial Public Class FormSelection
                                     If cmbModel.SelectedItem.ToString = "F630HS" Then indice = 630
                                     If cmbModel.SelectedItem.ToString = "F750HS" Then indice = 750
                                     If cmbModel.SelectedItem.ToString = "F900HS" Then indice = 900
+                                    If cmbModel.SelectedItem.ToString = "F1210HS" Then indice = 1200
                                     If cmbModel.SelectedItem.ToString = "F1500HS" Then indice = 1500
                                     If cmbModel.SelectedItem.ToString = "F1800HS" Then indice = 1800
                                 Else

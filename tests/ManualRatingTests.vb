@@ -152,6 +152,10 @@ Public Class ManualRatingTests
                 f.optR407C.Checked = True
                 Assert.True(f.optPST.Enabled)
                 Assert.False(f.optSPL.Enabled)
+                f.optPST.Checked = True
+                f.cmbModel.SelectedItem = "F900HS"      ' scelto prima: la F1210HS ha la sua taglia
+                Valuta(f, "F1210HS")
+                Assert.Equal({"F12HS", "F1210HS"}, intestazioni(f))
             End Using
             Using f = apri("PRISAVEL")
                 f.optSPH.Checked = True
