@@ -236,6 +236,12 @@ Module Varie
         End Try
     End Sub
 
+    ' Per la pagina stampata: Mono scrive il testo in punti (1/72"), non in centesimi di pollice come
+    ' Windows; in punti con la scala 0,72 testo, linee e immagini tornano dove li mette Windows.
+    Public Sub ScalaStampa(ByVal g As Graphics)
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then g.PageUnit = GraphicsUnit.Point : g.ScaleTransform(0.72F, 0.72F)
+    End Sub
+
     ' Il logo passa a PDFsharp come stream PNG
     Public Function PngStream(ByVal img As Image) As System.IO.MemoryStream
         PngStream = New System.IO.MemoryStream

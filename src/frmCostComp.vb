@@ -324,9 +324,7 @@ Public Class frmCostComp
     End Sub
 
     Private Sub PrintDoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDoc.PrintPage
-        ' Mono scrive il testo in punti (1/72"), non in centesimi di pollice come Windows: in punti con la
-        ' scala 0,72 testo, linee e immagini tornano dove li mette Windows
-        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.ScaleTransform(0.72F, 0.72F)
+        ScalaStampa(e.Graphics)
         ' Any drawing error is skipped and the rest of the page still prints. HasMorePages is
         ' never set, so every row must fit on one page.
         On Error Resume Next
