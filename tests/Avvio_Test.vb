@@ -36,4 +36,27 @@ Public Module Avvio_Test
         Return chiusi
     End Function
 
+    ' Chiama un metodo non pubblico (un gestore d'evento, un On... del controllo), come fa il programma.
+    Public Sub Invoca(oggetto As Object, metodo As String, ParamArray argomenti As Object())
+        Dim tipo = oggetto.GetType
+        Dim m As Reflection.MethodInfo = Nothing
+        While m Is Nothing
+            m = tipo.GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            tipo = tipo.BaseType
+        End While
+        m.Invoke(oggetto, argomenti)
+    End Sub
+
+    ' Sceglie il modello e preme Calcola dalla prima scheda (dopo un calcolo il form mostra i
+    ' risultati); i titoli dei messaggi chiusi vanno in messaggi. Rende le righe chieste della colonna
+    ' aggiunta, Nothing se nessuna colonna e' aggiunta.
+    Public Function Valuta(f As FormSelection, modello As String, messaggi As List(Of String), ParamArray righe As Integer()) As String()
+        f.SSTab1.SelectedIndex = 0
+        f.cmbModel.SelectedItem = modello
+        Dim n = f.dataResult.ColumnCount
+        messaggi.AddRange(CalcolaChiudendoDialoghi(f, Function(dlg) dlg.Text))
+        If f.dataResult.ColumnCount = n Then Return Nothing
+        Return righe.Select(Function(r) CStr(f.dataResult.Rows(r).Cells(n).Value)).ToArray()
+    End Function
+
 End Module

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Risparmio energetico (EnergySaving con FormPercentOfUsage e profilo utente), confronto con la
 ''' concorrenza (EnergySaving_2) e confronto dei costi (frmCostComp), attraverso le form.
@@ -69,16 +67,6 @@ Public Class EnergySavingTests
         timer.Stop()
         Return chiusi
     End Function
-
-    Private Shared Sub Invoca(oggetto As Object, metodo As String, ParamArray argomenti As Object())
-        Dim tipo = oggetto.GetType
-        Dim m As MethodInfo = Nothing
-        While m Is Nothing
-            m = tipo.GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance)
-            tipo = tipo.BaseType
-        End While
-        m.Invoke(oggetto, argomenti)
-    End Sub
 
     ' Calcola e attende il BackgroundWorker (al massimo un minuto); rende il risparmio mostrato.
     Private Shared Function Calcola(es As EnergySaving) As Integer

@@ -57,10 +57,6 @@ Public Class GridTests
         End Using
     End Sub
 
-    Private Shared Sub Invoca(oggetto As Object, metodo As String, ParamArray argomenti As Object())
-        oggetto.GetType.GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oggetto, argomenti)
-    End Sub
-
     <Fact>
     Public Sub UnaNuovaValutazioneNonTogliLeSpunteDelleAltre()
         Using f As New FormSelection

@@ -11,16 +11,10 @@ Public Class ManualRatingTests
     ' Titoli dei messaggi apparsi durante le valutazioni: chiusi come farebbe l'utente.
     Private messaggi As New List(Of String)
 
-    ' Sceglie il modello e preme Calcola dalla prima scheda (dopo un calcolo il form mostra i
-    ' risultati). Restituisce la colonna aggiunta (righe portata calcolata, temp. ingresso evaporatore,
-    ' perdita di carico, potenza assorbita, portata acqua), Nothing se nessuna colonna e' aggiunta.
+    ' La colonna aggiunta: righe portata calcolata, temp. ingresso evaporatore, perdita di carico,
+    ' potenza assorbita, portata acqua.
     Private Function Valuta(f As FormSelection, modello As String) As String()
-        f.SSTab1.SelectedIndex = 0
-        f.cmbModel.SelectedItem = modello
-        Dim n = f.dataResult.ColumnCount
-        messaggi.AddRange(CalcolaChiudendoDialoghi(f, Function(dlg) dlg.Text))
-        If f.dataResult.ColumnCount = n Then Return Nothing
-        Return {3, 6, 9, 12, 19}.Select(Function(r) CStr(f.dataResult.Rows(r).Cells(n).Value)).ToArray()
+        Return Avvio_Test.Valuta(f, modello, messaggi, 3, 6, 9, 12, 19)
     End Function
 
     Private Function Campi(f As FormSelection) As String()

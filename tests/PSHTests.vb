@@ -10,15 +10,9 @@ Public Class PSHTests
     ' Titoli dei messaggi apparsi durante le valutazioni: chiusi come farebbe l'utente.
     Private messaggi As New List(Of String)
 
-    ' Sceglie il modello e preme Calcola; restituisce le righe portata calcolata, temperatura uscita
-    ' dryer e portata acqua della colonna aggiunta, Nothing se nessuna colonna e' aggiunta.
+    ' La colonna aggiunta: righe portata calcolata, temperatura uscita dryer e portata acqua.
     Private Function Valuta(f As FormSelection, modello As String) As String()
-        f.SSTab1.SelectedIndex = 0
-        f.cmbModel.SelectedItem = modello
-        Dim n = f.dataResult.ColumnCount
-        messaggi.AddRange(CalcolaChiudendoDialoghi(f, Function(dlg) dlg.Text))
-        If f.dataResult.ColumnCount = n Then Return Nothing
-        Return {3, 8, 19}.Select(Function(r) CStr(f.dataResult.Rows(r).Cells(n).Value)).ToArray()
+        Return Avvio_Test.Valuta(f, modello, messaggi, 3, 8, 19)
     End Function
 
     Private Function ApriPSH(f As FormSelection) As FormSelection
