@@ -343,42 +343,42 @@ Partial Public Class FormStampa
                         Dim pos23 As New Point(posLeft, posTop + 30)
                         gfx.DrawString(StampaRow(26).ToString, fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
                         pos23 = New Point(posLeft + 380, posTop + 30)
-                        gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA, "0.0"), fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
+                        gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA * Conv_Btu, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA * Conv_Btu, "0.0"), fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
                         pos23 = New Point(posLeft + 420, posTop + 30)
                         gfx.DrawString(UMHeat, fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
                         posTop += 15
                         Dim pos24 As New Point(posLeft, posTop + 30)
                         gfx.DrawString(StampaRow(27).ToString, fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
                         pos24 = New Point(posLeft + 380, posTop + 30)
-                        gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV, "0.0"), fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
+                        gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV * Conv_Btu, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV * Conv_Btu, "0.0"), fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
                         pos24 = New Point(posLeft + 420, posTop + 30)
                         gfx.DrawString(UMHeat, fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
                         posTop += 15
                         Dim pos25 As New Point(posLeft, posTop + 30)
                         gfx.DrawString(StampaRow(28).ToString, fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
                         pos25 = New Point(posLeft + 380, posTop + 30)
-                        gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity, "0.0"), fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
+                        gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity * Conv_Btu, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity * Conv_Btu, "0.0"), fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
                         pos25 = New Point(posLeft + 420, posTop + 30)
                         gfx.DrawString(UMHeat, fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
                         posTop += 15
                         Dim pos26 As New Point(posLeft, posTop + 30)
                         gfx.DrawString(StampaRow(29).ToString, fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
                         pos26 = New Point(posLeft + 380, posTop + 30)
-                        gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP, "0.0"), fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
+                        gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP * Conv_Oz, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP * Conv_Oz, "0.0"), fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
                         pos26 = New Point(posLeft + 420, posTop + 30)
                         gfx.DrawString(UMCond, fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
                         posTop += 15
                         Dim pos27 As New Point(posLeft, posTop + 30)
                         gfx.DrawString(StampaRow(30).ToString, fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
                         pos27 = New Point(posLeft + 380, posTop + 30)
-                        gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UID, "0.00"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UID, "0.00"), fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
+                        gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UID * Conv_Oz, "0.00"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UID * Conv_Oz, "0.00"), fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
                         pos27 = New Point(posLeft + 420, posTop + 30)
                         gfx.DrawString(UMCond, fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
                         posTop += 15
                         Dim pos28 As New Point(posLeft, posTop + 30)
                         gfx.DrawString(StampaRow(31).ToString, fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
                         pos28 = New Point(posLeft + 380, posTop + 30)
-                        gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE, "0.000"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE, "0.000"), fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
+                        gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE * Conv_Oz, "0.000"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE * Conv_Oz, "0.000"), fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
                         pos28 = New Point(posLeft + 420, posTop + 30)
                         gfx.DrawString(UMCond, fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
                         posTop += 15
@@ -723,7 +723,7 @@ Partial Public Class FormStampa
                             Dim pos23 As New Point(posLeft, posTop + 30)
                             gfx2.DrawString(StampaRow(26).ToString, fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
                             pos23 = New Point(posLeft + 380, posTop + 30)
-                            gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA, "0.0"), fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
+                            gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA * Conv_Btu, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA * Conv_Btu, "0.0"), fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
                             pos23 = New Point(posLeft + 420, posTop + 30)
                             gfx2.DrawString(UMHeat, fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
 
@@ -733,7 +733,7 @@ Partial Public Class FormStampa
                             Dim pos24 As New Point(posLeft, posTop + 30)
                             gfx2.DrawString(StampaRow(27).ToString, fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
                             pos24 = New Point(posLeft + 380, posTop + 30)
-                            gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV, "0.0"), fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
+                            gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV * Conv_Btu, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV * Conv_Btu, "0.0"), fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
                             pos24 = New Point(posLeft + 420, posTop + 30)
                             gfx2.DrawString(UMHeat, fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
 
@@ -743,7 +743,7 @@ Partial Public Class FormStampa
                             Dim pos25 As New Point(posLeft, posTop + 30)
                             gfx2.DrawString(StampaRow(28).ToString, fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
                             pos25 = New Point(posLeft + 380, posTop + 30)
-                            gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity, "0.0"), fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
+                            gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity * Conv_Btu, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity * Conv_Btu, "0.0"), fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
                             pos25 = New Point(posLeft + 420, posTop + 30)
                             gfx2.DrawString(UMHeat, fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
 
@@ -753,7 +753,7 @@ Partial Public Class FormStampa
                             Dim pos26 As New Point(posLeft, posTop + 30)
                             gfx2.DrawString(StampaRow(29).ToString, fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
                             pos26 = New Point(posLeft + 380, posTop + 30)
-                            gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP, "0.0"), fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
+                            gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP * Conv_Oz, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP * Conv_Oz, "0.0"), fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
                             pos26 = New Point(posLeft + 420, posTop + 30)
                             gfx2.DrawString(UMCond, fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
 
@@ -763,7 +763,7 @@ Partial Public Class FormStampa
                             Dim pos27 As New Point(posLeft, posTop + 30)
                             gfx2.DrawString(StampaRow(30).ToString, fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
                             pos27 = New Point(posLeft + 380, posTop + 30)
-                            gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UID, "0.00"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UID, "0.00"), fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
+                            gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UID * Conv_Oz, "0.00"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UID * Conv_Oz, "0.00"), fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
                             pos27 = New Point(posLeft + 420, posTop + 30)
                             gfx2.DrawString(UMCond, fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
 
@@ -773,7 +773,7 @@ Partial Public Class FormStampa
                             Dim pos28 As New Point(posLeft, posTop + 30)
                             gfx2.DrawString(StampaRow(31).ToString, fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
                             pos28 = New Point(posLeft + 380, posTop + 30)
-                            gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE, "0.000"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE, "0.000"), fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
+                            gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE * Conv_Oz, "0.000"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE * Conv_Oz, "0.000"), fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
                             pos28 = New Point(posLeft + 420, posTop + 30)
                             gfx2.DrawString(UMCond, fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
 
@@ -867,7 +867,7 @@ Partial Public Class FormStampa
                             Dim pos23 As New Point(posLeft, posTop + 30)
                             gfx.DrawString(StampaRow(26).ToString, fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
                             pos23 = New Point(posLeft + 380, posTop + 30)
-                            gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA, "0.0"), fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
+                            gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA * Conv_Btu, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA * Conv_Btu, "0.0"), fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
                             pos23 = New Point(posLeft + 420, posTop + 30)
                             gfx.DrawString(UMHeat, fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
 
@@ -877,7 +877,7 @@ Partial Public Class FormStampa
                             Dim pos24 As New Point(posLeft, posTop + 30)
                             gfx.DrawString(StampaRow(27).ToString, fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
                             pos24 = New Point(posLeft + 380, posTop + 30)
-                            gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV, "0.0"), fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
+                            gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV * Conv_Btu, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV * Conv_Btu, "0.0"), fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
                             pos24 = New Point(posLeft + 420, posTop + 30)
                             gfx.DrawString(UMHeat, fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
 
@@ -887,7 +887,7 @@ Partial Public Class FormStampa
                             Dim pos25 As New Point(posLeft, posTop + 30)
                             gfx.DrawString(StampaRow(28).ToString, fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
                             pos25 = New Point(posLeft + 380, posTop + 30)
-                            gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity, "0.0"), fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
+                            gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity * Conv_Btu, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity * Conv_Btu, "0.0"), fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
                             pos25 = New Point(posLeft + 420, posTop + 30)
                             gfx.DrawString(UMHeat, fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
 
@@ -897,7 +897,7 @@ Partial Public Class FormStampa
                             Dim pos26 As New Point(posLeft, posTop + 30)
                             gfx.DrawString(StampaRow(29).ToString, fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
                             pos26 = New Point(posLeft + 380, posTop + 30)
-                            gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP, "0.0"), fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
+                            gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP * Conv_Oz, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP * Conv_Oz, "0.0"), fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
                             pos26 = New Point(posLeft + 420, posTop + 30)
                             gfx.DrawString(UMCond, fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
 
@@ -907,7 +907,7 @@ Partial Public Class FormStampa
                             Dim pos27 As New Point(posLeft, posTop + 30)
                             gfx.DrawString(StampaRow(30).ToString, fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
                             pos27 = New Point(posLeft + 380, posTop + 30)
-                            gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UID, "0.00"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UID, "0.00"), fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
+                            gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UID * Conv_Oz, "0.00"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UID * Conv_Oz, "0.00"), fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
                             pos27 = New Point(posLeft + 420, posTop + 30)
                             gfx.DrawString(UMCond, fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
 
@@ -917,7 +917,7 @@ Partial Public Class FormStampa
                             Dim pos28 As New Point(posLeft, posTop + 30)
                             gfx.DrawString(StampaRow(31).ToString, fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
                             pos28 = New Point(posLeft + 380, posTop + 30)
-                            gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE, "0.000"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE, "0.000"), fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
+                            gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE * Conv_Oz, "0.000"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE * Conv_Oz, "0.000"), fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
                             pos28 = New Point(posLeft + 420, posTop + 30)
                             gfx.DrawString(UMCond, fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
 
@@ -1254,7 +1254,7 @@ Partial Public Class FormStampa
                     Dim pos23 As New Point(posLeft, posTop + 30)
                     gfx2.DrawString(Stampa2Lang(26).ToString, fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
                     pos23 = New Point(posLeft + 380, posTop + 30)
-                    gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA, "0.0"), fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
+                    gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA * Conv_Btu, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA * Conv_Btu, "0.0"), fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
                     pos23 = New Point(posLeft + 420, posTop + 30)
                     gfx2.DrawString(UMHeat, fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
 
@@ -1264,7 +1264,7 @@ Partial Public Class FormStampa
                     Dim pos24 As New Point(posLeft, posTop + 30)
                     gfx2.DrawString(Stampa2Lang(27).ToString, fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
                     pos24 = New Point(posLeft + 380, posTop + 30)
-                    gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV, "0.0"), fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
+                    gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV * Conv_Btu, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV * Conv_Btu, "0.0"), fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
                     pos24 = New Point(posLeft + 420, posTop + 30)
                     gfx2.DrawString(UMHeat, fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
 
@@ -1274,7 +1274,7 @@ Partial Public Class FormStampa
                     Dim pos25 As New Point(posLeft, posTop + 30)
                     gfx2.DrawString(Stampa2Lang(28).ToString, fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
                     pos25 = New Point(posLeft + 380, posTop + 30)
-                    gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity, "0.0"), fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
+                    gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity * Conv_Btu, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity * Conv_Btu, "0.0"), fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
                     pos25 = New Point(posLeft + 420, posTop + 30)
                     gfx2.DrawString(UMHeat, fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
 
@@ -1284,7 +1284,7 @@ Partial Public Class FormStampa
                     Dim pos26 As New Point(posLeft, posTop + 30)
                     gfx2.DrawString(Stampa2Lang(29).ToString, fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
                     pos26 = New Point(posLeft + 380, posTop + 30)
-                    gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP, "0.0"), fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
+                    gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP * Conv_Oz, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP * Conv_Oz, "0.0"), fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
                     pos26 = New Point(posLeft + 420, posTop + 30)
                     gfx2.DrawString(UMCond, fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
 
@@ -1294,7 +1294,7 @@ Partial Public Class FormStampa
                     Dim pos27 As New Point(posLeft, posTop + 30)
                     gfx2.DrawString(Stampa2Lang(30).ToString, fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
                     pos27 = New Point(posLeft + 380, posTop + 30)
-                    gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UID, "0.00"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UID, "0.00"), fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
+                    gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UID * Conv_Oz, "0.00"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UID * Conv_Oz, "0.00"), fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
                     pos27 = New Point(posLeft + 420, posTop + 30)
                     gfx2.DrawString(UMCond, fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
 
@@ -1304,7 +1304,7 @@ Partial Public Class FormStampa
                     Dim pos28 As New Point(posLeft, posTop + 30)
                     gfx2.DrawString(Stampa2Lang(31).ToString, fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
                     pos28 = New Point(posLeft + 380, posTop + 30)
-                    gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE, "0.000"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE, "0.000"), fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
+                    gfx2.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE * Conv_Oz, "0.000"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE * Conv_Oz, "0.000"), fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
                     pos28 = New Point(posLeft + 420, posTop + 30)
                     gfx2.DrawString(UMCond, fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
 
@@ -1392,7 +1392,7 @@ Partial Public Class FormStampa
                     Dim pos23 As New Point(posLeft, posTop + 30)
                     gfx.DrawString(Stampa2Lang(26).ToString, fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
                     pos23 = New Point(posLeft + 380, posTop + 30)
-                    gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA, "0.0"), fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
+                    gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA * Conv_Btu, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QAA * Conv_Btu, "0.0"), fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
                     pos23 = New Point(posLeft + 420, posTop + 30)
                     gfx.DrawString(UMHeat, fontTitle2, XBrushes.Black, pos23, XStringFormats.TopLeft)
 
@@ -1402,7 +1402,7 @@ Partial Public Class FormStampa
                     Dim pos24 As New Point(posLeft, posTop + 30)
                     gfx.DrawString(Stampa2Lang(27).ToString, fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
                     pos24 = New Point(posLeft + 380, posTop + 30)
-                    gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV, "0.0"), fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
+                    gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV * Conv_Btu, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).QEV * Conv_Btu, "0.0"), fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
                     pos24 = New Point(posLeft + 420, posTop + 30)
                     gfx.DrawString(UMHeat, fontTitle2, XBrushes.Black, pos24, XStringFormats.TopLeft)
 
@@ -1412,7 +1412,7 @@ Partial Public Class FormStampa
                     Dim pos25 As New Point(posLeft, posTop + 30)
                     gfx.DrawString(Stampa2Lang(28).ToString, fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
                     pos25 = New Point(posLeft + 380, posTop + 30)
-                    gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity, "0.0"), fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
+                    gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity * Conv_Btu, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).ReqCondCapacity * Conv_Btu, "0.0"), fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
                     pos25 = New Point(posLeft + 420, posTop + 30)
                     gfx.DrawString(UMHeat, fontTitle2, XBrushes.Black, pos25, XStringFormats.TopLeft)
 
@@ -1422,7 +1422,7 @@ Partial Public Class FormStampa
                     Dim pos26 As New Point(posLeft, posTop + 30)
                     gfx.DrawString(Stampa2Lang(29).ToString, fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
                     pos26 = New Point(posLeft + 380, posTop + 30)
-                    gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP, "0.0"), fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
+                    gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP * Conv_Oz, "0.0"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UASP * Conv_Oz, "0.0"), fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
                     pos26 = New Point(posLeft + 420, posTop + 30)
                     gfx.DrawString(UMCond, fontTitle2, XBrushes.Black, pos26, XStringFormats.TopLeft)
 
@@ -1432,7 +1432,7 @@ Partial Public Class FormStampa
                     Dim pos27 As New Point(posLeft, posTop + 30)
                     gfx.DrawString(Stampa2Lang(30).ToString, fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
                     pos27 = New Point(posLeft + 380, posTop + 30)
-                    gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UID, "0.00"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UID, "0.00"), fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
+                    gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UID * Conv_Oz, "0.00"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UID * Conv_Oz, "0.00"), fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
                     pos27 = New Point(posLeft + 420, posTop + 30)
                     gfx.DrawString(UMCond, fontTitle2, XBrushes.Black, pos27, XStringFormats.TopLeft)
 
@@ -1442,7 +1442,7 @@ Partial Public Class FormStampa
                     Dim pos28 As New Point(posLeft, posTop + 30)
                     gfx.DrawString(Stampa2Lang(31).ToString, fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
                     pos28 = New Point(posLeft + 380, posTop + 30)
-                    gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE, "0.000"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE, "0.000"), fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
+                    gfx.DrawString(Space(10 - Len(Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE * Conv_Oz, "0.000"))) + Format(MyListOfDryerTable(PrintingFields(0) - 2).UUE * Conv_Oz, "0.000"), fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
                     pos28 = New Point(posLeft + 420, posTop + 30)
                     gfx.DrawString(UMCond, fontTitle2, XBrushes.Black, pos28, XStringFormats.TopLeft)
 

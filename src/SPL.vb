@@ -1127,9 +1127,9 @@ Module SPL
                         End If
                     Case "TALSANOR", "TALSANOR_US", "TALSANOR_AUS"
                         If HERTZ50 = 1 Then
-                            Modello = "F30HS"
+                            Modello = "F39HS"
                         Else
-                            Modello = "F100HS"
+                            Modello = "F125HS"
                         End If
                     Case "CHAMPION"
                         If HERTZ50 = 1 Then

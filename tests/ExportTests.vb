@@ -20,10 +20,12 @@ Public Class ExportTests
         Directory.CreateDirectory(cartella)
     End Sub
 
-    ' Default window (manual, PST, water cooled, first preset): the first two models are rated.
-    Private Function DueQuotazioni() As FormSelection
+    ' Default window (manual, PST, water cooled, the preset given, first by default): the first two
+    ' models are rated.
+    Private Function DueQuotazioni(Optional ByVal condizioni As Integer = 0) As FormSelection
         Dim f As New FormSelection
         f.Show()
+        f.cmbCondtions.SelectedIndex = condizioni
         MyListOfDryerTable.Clear()
         For i = 0 To 1
             f.SSTab1.SelectedIndex = 0
@@ -98,10 +100,11 @@ Public Class ExportTests
     End Sub
 
     ' Second language German; the filters are accepted for the first dryer and refused for the
-    ' second, which must then have none.
+    ' second, which must then have none. Under the N.A. Standard preset each sheet's condenser and
+    ' condensate lines are the grid's rows 13 and 16, in Btu/min and oz/scf.
     <Fact>
     Public Sub Pdf_UnoPerEssiccatoreSpuntato_InSecondaLingua_FiltriSoloSeAccettati()
-        Using f = DueQuotazioni()
+        Using f = DueQuotazioni(1)
             Dim nomi = MyListOfDryerTable.Select(Function(d) d.Modello & ".pdf").ToList
             nomi.ForEach(AddressOf File.Delete)
             f.dataResult.Rows(28).Cells(2).Value = True
@@ -128,6 +131,14 @@ Public Class ExportTests
             For Each testo In {primo, secondo}
                 Assert.Contains(Stampa2Lang(5), testo)
                 Assert.DoesNotContain(StampaRow(5), testo)
+            Next
+            For c = 0 To 1
+                Dim righe = {primo, secondo}(c).Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                Dim condensatore = Array.IndexOf(righe, Stampa2Lang(28))
+                Assert.Equal(UMHeat, righe(condensatore + 2))
+                Assert.InRange(CDbl(righe(condensatore + 1)) - CDbl(f.dataResult.Rows(13).Cells(c + 2).Value), -0.051, 0.051)
+                Dim condensa = Array.IndexOf(righe, Stampa2Lang(31))
+                Assert.Equal({f.dataResult.Rows(16).Cells(c + 2).Value.ToString, UMCond}, {righe(condensa + 1).Trim, righe(condensa + 2)})
             Next
             Assert.Contains("Recommended filter:", primo)
             Assert.DoesNotContain("Recommended filter:", secondo)

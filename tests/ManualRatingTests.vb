@@ -141,7 +141,8 @@ Public Class ManualRatingTests
                 Assert.False(f.optPST.Enabled)
                 f.optSPL.Checked = True
                 Valuta(f, "F12HS")
-                Assert.Equal({"F12HS"}, intestazioni(f))
+                Valuta(f, "F39HS")
+                Assert.Equal({"F12HS", "F39HS"}, intestazioni(f))
                 ' di nuovo R407C: la PST torna selezionabile, la SPE no
                 f.optR407C.Checked = True
                 Assert.True(f.optPST.Enabled)
@@ -149,7 +150,7 @@ Public Class ManualRatingTests
                 f.optPST.Checked = True
                 f.cmbModel.SelectedItem = "F900HS"      ' scelto prima: la F1210HS ha la sua taglia
                 Valuta(f, "F1210HS")
-                Assert.Equal({"F12HS", "F1210HS"}, intestazioni(f))
+                Assert.Equal({"F12HS", "F39HS", "F1210HS"}, intestazioni(f))
             End Using
             Using f = apri("PRISAVEL")
                 f.optSPH.Checked = True
