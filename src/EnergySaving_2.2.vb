@@ -31,10 +31,9 @@ Public Class EnergySaving_2
         Dim RisparmioConsumoTotale As Double
 
 
-        ' Empty text is read as 0, so an empty or zero field is rejected. The click stops at the
-        ' first failing field, so only one field is marked at a time. Text that is not a number
-        ' makes CDbl throw.
-        If CDbl(IIf(txtValori6.Text = "", "0", txtValori6.Text)) = 0 Then
+        ' An empty, zero or non-numeric field is rejected. The click stops at the
+        ' first failing field, so only one field is marked at a time.
+        If Not IsNumeric(txtValori6.Text) OrElse CDbl(txtValori6.Text) = 0 Then
             MsgBox("Insert a value!")
             ' controlloCampiValidi looks for this exact tint, so change both together.
             txtValori6.BackColor = Drawing.Color.FromArgb(&HFF, &HDD, &HDD)
@@ -43,7 +42,7 @@ Public Class EnergySaving_2
             Exit Sub
         End If
 
-        If CDbl(IIf(txtValori2.Text = "", "0", txtValori2.Text)) = 0 Then
+        If Not IsNumeric(txtValori2.Text) OrElse CDbl(txtValori2.Text) = 0 Then
             MsgBox("Insert a value!")
             txtValori2.BackColor = Drawing.Color.FromArgb(&HFF, &HDD, &HDD)
             Label9.Visible = True
@@ -51,7 +50,7 @@ Public Class EnergySaving_2
             Exit Sub
         End If
 
-        If CDbl(IIf(txtValori3.Text = "", "0", txtValori3.Text)) = 0 Then
+        If Not IsNumeric(txtValori3.Text) OrElse CDbl(txtValori3.Text) = 0 Then
             MsgBox("Insert a value!")
             txtValori3.BackColor = Drawing.Color.FromArgb(&HFF, &HDD, &HDD)
             Label10.Visible = True
@@ -71,6 +70,10 @@ Public Class EnergySaving_2
 
         SovrapressioneCompetitor = CDbl(txtValori3.Text)
 
+        If Not IsNumeric(txtValori4.Text) Then
+            MsgBox("Insert a value!")
+            Exit Sub
+        End If
         PerditaCompetitor = CDbl(txtValori4.Text)
 
         EnergySaving_Compet = optYes.Checked
@@ -181,7 +184,7 @@ Public Class EnergySaving_2
 
     ''' <summary>
     ''' A new dialog is built on each click, and its printer choice is copied to PrintDoc. Any
-    ''' exception is discarded, so a failed print shows no message.
+    ''' exception is shown in a message box.
     ''' </summary>
     Private Sub btnStampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStampa.Click
         Try
@@ -193,6 +196,7 @@ Public Class EnergySaving_2
                 PrintDoc.Print()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -225,6 +229,7 @@ Public Class EnergySaving_2
         End Select
 
         e.Graphics.DrawImage(img, x + 125, 30)
+        img.Dispose()
 
         ' Text columns sit at fixed x 32 and 550 whatever the margins are. Only the vertical start
         ' follows MarginBounds.Y.
@@ -415,8 +420,11 @@ Public Class EnergySaving_2
             sql = "SELECT NomeControllo ," & language & " FROM tbl_DryRating where form='EnergySaving_2'"
             da = New OleDb.OleDbDataAdapter(sql, con)
 
-            da.Fill(dt)
-            con.Close()
+            Try
+                da.Fill(dt)
+            Finally
+                con.Close()
+            End Try
 
             ' Rows are taken by position with no ORDER BY, so the table's row order for this form
             ' decides which text lands where. Rows 1 to 3 label both dryers. Any error, such as
