@@ -96,9 +96,12 @@ Public Class FormESHelp
             sqlA = "SELECT NomeControllo ," & language & " FROM tbl_DryRating where form='FormESHelp' order by ID"
 
             dataAdapterA = New OleDbDataAdapter(sqlA, connectionA)
-            dataAdapterA.Fill(dataTableA)
-            ' Closing here is fine, because Fill has already copied the rows into the DataTable.
-            connectionA.Close()
+            Try
+                dataAdapterA.Fill(dataTableA)
+            Finally
+                ' Closing here is fine, because Fill has already copied the rows into the DataTable.
+                connectionA.Close()
+            End Try
 
             ' Item(0) is NomeControllo and Item(1) the language column. Only the first row is
             ' used, and an empty table throws into the Catch.
