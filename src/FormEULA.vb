@@ -60,12 +60,15 @@ Public Class FormEULA
 
             connectionA.ConnectionString = My.Settings.DryRatingConnectionString1
             connectionA.Open()
+            Try
 
-            sqlA = "SELECT NomeControllo ," & language & " FROM tbl_DryRating where form='FormEULA' order by ID"
+                sqlA = "SELECT NomeControllo ," & language & " FROM tbl_DryRating where form='FormEULA' order by ID"
 
-            dataAdapterA = New OleDbDataAdapter(sqlA, connectionA)
-            dataAdapterA.Fill(dataTableA)
-            connectionA.Close()
+                dataAdapterA = New OleDbDataAdapter(sqlA, connectionA)
+                dataAdapterA.Fill(dataTableA)
+            Finally
+                connectionA.Close()
+            End Try
 
 
             btnExit.Text = dataTableA.Rows(0).Item(1).ToString
