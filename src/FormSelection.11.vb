@@ -177,11 +177,11 @@ Partial Public Class FormSelection
 
             End If
             dataResult.Rows(24).Cells(dataResult.Columns.Count - 1).Value = MyListOfDryerGen.Item(i).Alimentazione      'alimentazione
-            ' Dots are turned into commas before CDbl, which parses with the current culture. Text
+            ' Commas are turned into dots before parsing with the invariant culture. Text
             ' that is not a number throws, and nothing in this method catches it.
-            dataResult.Rows(25).Cells(dataResult.Columns.Count - 1).Value = Format(CDbl(txtTempAsp.Text.Replace(".", ",")), "0.00")
-            dataResult.Rows(26).Cells(dataResult.Columns.Count - 1).Value = Format(CDbl(txtPressAsp.Text.Replace(".", ",")), "0.00")
-            dataResult.Rows(27).Cells(dataResult.Columns.Count - 1).Value = Format(CDbl(txtUMREL.Text.Replace(".", ",")), "0.00")
+            dataResult.Rows(25).Cells(dataResult.Columns.Count - 1).Value = Format(Double.Parse(txtTempAsp.Text.Replace(",", "."), Globalization.CultureInfo.InvariantCulture), "0.00")
+            dataResult.Rows(26).Cells(dataResult.Columns.Count - 1).Value = Format(Double.Parse(txtPressAsp.Text.Replace(",", "."), Globalization.CultureInfo.InvariantCulture), "0.00")
+            dataResult.Rows(27).Cells(dataResult.Columns.Count - 1).Value = Format(Double.Parse(txtUMREL.Text.Replace(",", "."), Globalization.CultureInfo.InvariantCulture), "0.00")
 
             ''CHECKBOX
             Dim click As Boolean = False
@@ -241,11 +241,12 @@ Partial Public Class FormSelection
 
             End If
 
-            Dim frmStampa As New FormStampa
-            frmStampa.ShowDialog()
+            Using frmStampa As New FormStampa
+                frmStampa.ShowDialog()
+            End Using
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
