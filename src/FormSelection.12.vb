@@ -331,6 +331,7 @@ Partial Public Class FormSelection
         ' Relative humidity is a percentage, so the valid range is 0 to 100 with no unit
         ' conversion.
         If UR > 100 Then
+            Mess1 = "100% "
             If automatico = 0 Then
                 MessageBox.Show(MsgError(21) + " " + Mess1 + vbCr + " " + MsgError(12) + " " + DITTA, MsgError(22), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
@@ -340,6 +341,7 @@ Partial Public Class FormSelection
             Label8.Visible = True
         End If
         If UR < 0 Then
+            Mess1 = "0% "
             If automatico = 0 Then
                 MessageBox.Show(MsgError(23) + " " + Mess1 + vbCr + " " + MsgError(12) + " " + DITTA, MsgError(22), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
