@@ -77,9 +77,11 @@ Partial Public Class FormSelection
 
             Dim da As New OleDb.OleDbDataAdapter(query, connString)
 
-            da.Fill(dt)
-
-            connString.Close()
+            Try
+                da.Fill(dt)
+            Finally
+                connString.Close()
+            End Try
 
             ' Texts are assigned by row position, not by NomeControllo. The table rows for this
             ' form must therefore stay in this ID order, because inserting or removing a row
