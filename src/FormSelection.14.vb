@@ -23,7 +23,7 @@ Partial Public Class FormSelection
             optPST.Text = " DS220-1800 " : optPST.Enabled = True
         End If
         If AIR = 1 And HERTZ60 = 1 And R134 = 1 Then
-            optPST.Enabled = True : optPSH.Enabled = True
+            optPST.Enabled = False : optPSH.Enabled = False
         End If
         If AIR = 1 And HERTZ60 = 1 And R407 = 1 Then
             optPST.Enabled = True : optPSH.Enabled = True : optPST.Text = " DS70-1980 "
