@@ -171,7 +171,11 @@ Partial Public Class FormSelection
             dataResult.Columns(1).SortMode = DataGridViewColumnSortMode.NotSortable
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, programma, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If dataResult.Columns.Count = 0 Then
+                dataResult.Columns.Add(0, " ")
+                dataResult.Columns.Add(1, " ")
+            End If
         End Try
 
     End Sub
