@@ -208,11 +208,10 @@ Partial Public Class FormSelection
         'importazione descrizione righe dataResult
         Dim table As New DataTable()
         ' Every row read below indexes this table from 0 to 26 by position. If the connection or
-        ' query fails, the error is swallowed and the table stays empty, so the first row read
-        ' throws.
+        ' query fails, the error is passed on to the caller and the connection is closed.
+        'creazione connessione
+        Dim conn As New OleDb.OleDbConnection
         Try
-            'creazione connessione
-            Dim conn As New OleDb.OleDbConnection
             'impostazione stringa di connessione
             conn.ConnectionString = My.Settings.DryRatingConnectionString1
             conn.Open()
@@ -230,8 +229,8 @@ Partial Public Class FormSelection
             'riempimento tabella
             da.Fill(table)
             conn.Close()
-        Catch ex As Exception
-
+        Finally
+            conn.Close()
         End Try
 
         ' TipoGriglia 1 is the air layout and 2 the water layout. Automatic mode takes this from
