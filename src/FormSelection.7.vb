@@ -5,6 +5,8 @@ Partial Public Class FormSelection
 
   Private Sub tsbExcelExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbExcelExport.Click
 
+    Dim _oexcel As Excel.Application = Nothing
+
     Try
 
       Dim _sFile As String = ""
@@ -44,7 +46,7 @@ Partial Public Class FormSelection
 
       ' With two rows or fewer there is nothing to export, and the file is not written.
       If Me.dataResult.Rows.Count > 2 Then
-        Dim _oexcel As New Excel.Application
+        _oexcel = New Excel.Application
         Dim _obook As Excel.Workbook
         Dim _osheet As Excel.Worksheet
 
@@ -133,7 +135,12 @@ Partial Public Class FormSelection
 
     Catch ex As Exception
 
-      System.Diagnostics.Debugger.Break()
+      If _oexcel IsNot Nothing Then
+        _oexcel.DisplayAlerts = False
+        _oexcel.Quit()
+        _oexcel = Nothing
+      End If
+      MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
     End Try
 
@@ -183,7 +190,8 @@ Partial Public Class FormSelection
 
       ' Columns 0 and 1 hold the row labels, so quotation columns start at 2 and grid column _j
       ' matches MyListOfDryerTable item _j - 2.
-      For _j = 2 To Me.dataResult.ColumnCount - 1 Step 1
+      _j = 2
+      Do While _j <= Me.dataResult.ColumnCount - 1
         If dataResult.Rows(28).Cells(_j).Value = True Then
           Me.dataResult.Columns.RemoveAt(_j)
           MyListOfDryerTable.RemoveAt(_j - 2)
@@ -191,9 +199,12 @@ Partial Public Class FormSelection
           ' test it too.
           _j -= 1
         End If
-      Next _j
+        _j += 1
+      Loop
 
     Catch ex As Exception
+
+      MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
     End Try
 
@@ -226,6 +237,8 @@ Partial Public Class FormSelection
       creaDoc()
 
     Catch ex As Exception
+
+      MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
     End Try
 

@@ -20,6 +20,10 @@ Namespace Global.Microsoft.Office.Interop.Excel
     Public Class Application
         Public Property Visible As Boolean
         Public Property UserControl As Boolean
+        Public Property DisplayAlerts As Boolean
+        ' Nothing runs behind the stand-in, so there is nothing to end.
+        Public Sub Quit()
+        End Sub
         Public ReadOnly Property Workbooks As New Workbooks
         Public ReadOnly Property Columns As New Range
         Public ReadOnly Property Rows As New Range
