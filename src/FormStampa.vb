@@ -246,7 +246,7 @@ Partial Public Class FormStampa
             Call RecuperaRigheDiStampa()
             creaPDF()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -325,7 +325,7 @@ Partial Public Class FormStampa
                     ' For Spanish, the Spanish option is shown but cannot be chosen.
                     Case "E"
 
-                        optITA.Text = "Italien"
+                        optITA.Text = "Italiano"
                         optD.Text = "Alemán"
                         optF.Text = "Francés"
                         optE.Text = "Español"
