@@ -138,6 +138,7 @@ Module FunzLanrotec_Alette
             coe2 = 0.28665 * (f1 ^ (-0.2)) + 0.207193 * (f1 ^ (-0.1)) + 1
         End If
 
+        L = Ap
         Dim coe3 = 0.617 + (1.724065 * (L / InletAr) ^ 4) - (3.763194 * (L / InletAr) ^ 5) + (2.422129 * (L / InletAr) ^ 6)
         ' Loss coefficient from the contraction coefficient coe3 and the profile factor coe2. With
         ' coe2 = 1 it reduces to (1/coe3 − 1)².
@@ -296,7 +297,7 @@ Module FunzLanrotec_Alette
         ' The first term is the area change from the side-2 manifold into the collector
         ' (LarghcollettoreSboccoLato1_m × Largh), in mbar. The second is coefficiente_demister ×
         ' SPLssDem velocity heads over the demister face AletezzaDem × LarghDem.
-        DeltaPDemister = Arterm * (1 - (inLetArManifLato2 / (LarghcollettoreSboccoLato1_m * Largh)) ^ 2) / 100 + (coefficiente_demister * SPLssDem * (Flow / Nscamb * 1.293 / (AletezzaDem * LarghDem) / 3600) ^ 2) / (2 * RO)
+        DeltaPDemister = Arterm * (1 - (inLetArManifLato2 / (LarghcollettoreSboccoLato1_m * Largh)) ^ 2) / 100 + (coefficiente_demister * SPLssDem * (Flow / Nscamb * 1.293 / (AletezzaDem * LarghDem) / 3600) ^ 2) / (2 * RO) / 100
 
     End Function
 
@@ -749,8 +750,8 @@ Module FunzLanrotec_Alette
                 a2media = a2media * fcAa
 
                 If conF1 = "RLF" Then
-                    ' This branch uses a fixed 5 K of subcooling instead of Sottoraffred.
-                    TBubblecondSott = TBubblecond - 5
+                    ' This branch subtracts the subcooling Sottoraffred from the bubble temperature.
+                    TBubblecondSott = TBubblecond - Sottoraffred
                     Entregom3 = Entalpia_Liquido_R407C(TBubblecondSott)
                     CalOmid = Calore_Latente_R407C(TMidevap)
                     EntaBubevap = Entalpia_Liquido_R407C(TBubbleevap)
