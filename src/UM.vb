@@ -16,11 +16,11 @@ Module UM
     Public Const NM3_SCF As Double = 37.88
 
     ' USGPM
-    Public Const M3h_Galmin As Double = 3.666153911
+    Public Const M3h_Galmin As Double = 4.402867539
     ''' <summary>
-    ''' Goes from grams of water per hour to gallons per hour: 1000 g/h × Grh_Galh ≈ 0.22 gal/h.
+    ''' Goes from grams of water per hour to gallons per hour: 1000 g/h × Grh_Galh ≈ 0.264 gal/h.
     ''' </summary>
-    Public Const Grh_Galh As Double = 0.0002199692347
+    Public Const Grh_Galh As Double = 0.0002641720524
 
     'Lt
     Public Const Grh_Lth As Double = 0.001
