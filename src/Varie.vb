@@ -116,7 +116,9 @@ Module Varie
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If conS2 IsNot Nothing Then conS2.Close()
         End Try
 
 
@@ -150,7 +152,9 @@ Module Varie
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If conS2 IsNot Nothing Then conS2.Close()
         End Try
 
 
@@ -183,7 +187,7 @@ Module Varie
             Next i
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 
@@ -220,7 +224,7 @@ Module Varie
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
