@@ -304,7 +304,7 @@ Public Class frmCostComp
     Private Sub btnStampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStampa.Click
         Try
             ' This local dialog hides the designer's PrintDialog1. Any printing error is
-            ' swallowed.
+            ' reported in a message box.
             Dim PrintDialog1 As New PrintDialog()
 
             PrintDialog1.Document = PrintDoc 'Dichiara il documento che deve stampare 
@@ -319,7 +319,7 @@ Public Class frmCostComp
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -330,6 +330,8 @@ Public Class frmCostComp
         On Error Resume Next
         Dim posX, posY, posXX As Integer
         Dim Arial10 As New Font("arial", 10, FontStyle.Regular)
+        Dim Arial9 As New Font("arial", 9, FontStyle.Regular)
+        Dim Arial12U As New Font("arial", 12, FontStyle.Underline)
         Dim myBrush As New SolidBrush(Color.Black)
         Dim logoSeldelio As Image
         Dim myPen As System.Drawing.Pen = System.Drawing.Pens.Black
@@ -377,100 +379,100 @@ Public Class frmCostComp
         e.Graphics.DrawLine(myPen, posXX, posY, posXX + 720, posY)
 
         posY = posY + 45
-        e.Graphics.DrawString(lblCostoEnergia.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(lblCostoEnergia.Text, Arial9, myBrush, posXX, posY)
         ' Labels sit at x = 32 and values at x = 550, in the printer's page units.
         posXX = 550
-        e.Graphics.DrawString(TextBox7.Text & " " & TextBox10.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(TextBox7.Text & " " & TextBox10.Text, Arial9, myBrush, posXX, posY)
         posY = posY + 22
         posXX = 32
-        e.Graphics.DrawString(lblOreAnno.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(lblOreAnno.Text, Arial9, myBrush, posXX, posY)
         posXX = 550
-        e.Graphics.DrawString(TextBox4.Text & " " & TextBox6.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(TextBox4.Text & " " & TextBox6.Text, Arial9, myBrush, posXX, posY)
         posY = posY + 22
         posXX = 32
-        e.Graphics.DrawString(lblEfficenza.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(lblEfficenza.Text, Arial9, myBrush, posXX, posY)
         posXX = 550
-        e.Graphics.DrawString(txtEffCmpAria.Text & " " & cmbEffCmpAriaUM.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(txtEffCmpAria.Text & " " & cmbEffCmpAriaUM.Text, Arial9, myBrush, posXX, posY)
         posY = posY + 22
         posXX = 32
-        e.Graphics.DrawString(lblPotenza.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(lblPotenza.Text, Arial9, myBrush, posXX, posY)
         posXX = 550
-        e.Graphics.DrawString(txtPotCmpAria.Text & " " & txtPotCmpAriaUM.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(txtPotCmpAria.Text & " " & txtPotCmpAriaUM.Text, Arial9, myBrush, posXX, posY)
         posY = posY + 55
 
         posXX = 32
-        e.Graphics.DrawString(lblDetail_2.Text, New Font("arial", 12, FontStyle.Underline), myBrush, posXX, posY)
+        e.Graphics.DrawString(lblDetail_2.Text, Arial12U, myBrush, posXX, posY)
         posY = posY + 40
 
         ' Label - dati fissi
-        e.Graphics.DrawString(lblModelDryer.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(lblModelDryer.Text, Arial9, myBrush, posXX, posY)
         posXX = 550
-        e.Graphics.DrawString(txtModelDryer.Text & " - " & Label21.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(txtModelDryer.Text & " - " & Label21.Text, Arial9, myBrush, posXX, posY)
         posY = posY + 22
         posXX = 32
-        e.Graphics.DrawString(lblBuyPrice.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(lblBuyPrice.Text, Arial9, myBrush, posXX, posY)
         posXX = 550
-        e.Graphics.DrawString(txtValoriH.Text & " " & TextBox3.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(txtValoriH.Text & " " & TextBox3.Text, Arial9, myBrush, posXX, posY)
         posY = posY + 22
         posXX = 32
-        e.Graphics.DrawString(lblFullLoadPres.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(lblFullLoadPres.Text, Arial9, myBrush, posXX, posY)
         posXX = 550
-        e.Graphics.DrawString(txtConsumoLanrotec.Text & " " & TextBox5.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(txtConsumoLanrotec.Text & " " & TextBox5.Text, Arial9, myBrush, posXX, posY)
 
         posY = posY + 22
         posXX = 32
-        e.Graphics.DrawString(lblPressureDropAt.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(lblPressureDropAt.Text, Arial9, myBrush, posXX, posY)
         posXX = 550
-        e.Graphics.DrawString(txtDeltaPiLanrotec.Text & " " & cmbPerditeCaricoUM.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(txtDeltaPiLanrotec.Text & " " & cmbPerditeCaricoUM.Text, Arial9, myBrush, posXX, posY)
         posY = posY + 55
         '
         ' Dati concorrenza
         posXX = 32
-        e.Graphics.DrawString(lblConcorrenza.Text, New Font("arial", 12, FontStyle.Underline), myBrush, posXX, posY)
+        e.Graphics.DrawString(lblConcorrenza.Text, Arial12U, myBrush, posXX, posY)
         posY = posY + 40
         posXX = 32
-        e.Graphics.DrawString(Label3.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(Label3.Text, Arial9, myBrush, posXX, posY)
         posXX = 550
-        e.Graphics.DrawString(txtValoriC.Text & " " & TextBox12.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(txtValoriC.Text & " " & TextBox12.Text, Arial9, myBrush, posXX, posY)
 
         posY = posY + 22 : posXX = 32
-        e.Graphics.DrawString(Label4.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(Label4.Text, Arial9, myBrush, posXX, posY)
         posXX = 550
-        e.Graphics.DrawString(txtValori3.Text & " " & TextBox9.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(txtValori3.Text & " " & TextBox9.Text, Arial9, myBrush, posXX, posY)
 
         posY = posY + 22 : posXX = 32
-        e.Graphics.DrawString(Label13.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(Label13.Text, Arial9, myBrush, posXX, posY)
         posXX = 550
-        e.Graphics.DrawString(txtPerditeConcorrenzaNormalizzate.Text & " " & TextBox13.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(txtPerditeConcorrenzaNormalizzate.Text & " " & TextBox13.Text, Arial9, myBrush, posXX, posY)
 
         posY = posY + 22 : posXX = 32
         Dim strPrintCostoConcorrenza As String = "(" & Label2.Text & " " & txtPortataConcorrenza.Text & " " & TextBox2.Text & ", " & Label5.Text & " " & txtPerditeConcorrenza.Text & " " & txtPressureDropMaxAirFlow.Text & ")"
-        e.Graphics.DrawString(strPrintCostoConcorrenza, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(strPrintCostoConcorrenza, Arial9, myBrush, posXX, posY)
 
         posY = posY + 55 : posXX = 32
         ' Costi
 
         posXX = 32
-        e.Graphics.DrawString(lblPriceDifference.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(lblPriceDifference.Text, Arial9, myBrush, posXX, posY)
         posXX = 550
-        e.Graphics.DrawString(txtRisNostro.Text & " " & TextBox3.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(txtRisNostro.Text & " " & TextBox3.Text, Arial9, myBrush, posXX, posY)
 
         posY = posY + 22
         posXX = 32
-        e.Graphics.DrawString(Label6.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(Label6.Text, Arial9, myBrush, posXX, posY)
         posXX = 550
-        e.Graphics.DrawString(txtRisConcorrenza.Text & " " & TextBox3.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(txtRisConcorrenza.Text & " " & TextBox3.Text, Arial9, myBrush, posXX, posY)
 
         posY = posY + 22
         posXX = 32
-        e.Graphics.DrawString(Label14.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(Label14.Text, Arial9, myBrush, posXX, posY)
         posXX = 550
-        e.Graphics.DrawString(txtDeltaCosto.Text & " " & TextBox3.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(txtDeltaCosto.Text & " " & TextBox3.Text, Arial9, myBrush, posXX, posY)
 
         posY = posY + 22 : posXX = 32
-        e.Graphics.DrawString(Label7.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(Label7.Text, Arial9, myBrush, posXX, posY)
         posXX = 550
-        e.Graphics.DrawString(txtPayBack.Text, New Font("arial", 9, FontStyle.Regular), myBrush, posXX, posY)
+        e.Graphics.DrawString(txtPayBack.Text, Arial9, myBrush, posXX, posY)
 
         ' The footer box starts 10 units above the bottom margin and is as tall as the space under
         ' that margin.
@@ -480,12 +482,17 @@ Public Class frmCostComp
         stringFormat.LineAlignment = StringAlignment.Near
         stringFormat.Alignment = StringAlignment.Center
         'Footer
-        e.Graphics.DrawString("Software: " & programma, New Font("arial", 9, FontStyle.Regular), myBrush, printRect, stringFormat)
+        e.Graphics.DrawString("Software: " & programma, Arial9, myBrush, printRect, stringFormat)
+        stringFormat.Dispose()
+        Arial9.Dispose()
+        Arial10.Dispose()
+        Arial12U.Dispose()
+        myBrush.Dispose()
 
     End Sub
 
     ''' <summary>
-    ''' Under On Error Resume Next a failure in drawing, saving or opening the viewer is skipped
+    ''' Under On Error Resume Next a failure in drawing or opening the viewer is skipped
     ''' without a message.
     ''' </summary>
     Private Sub PrintDoc_PrintPDF()
@@ -670,8 +677,16 @@ Public Class frmCostComp
         If System.IO.File.Exists(fileName) Then
             System.IO.File.Delete(fileName)
         End If
+        If System.IO.File.Exists(fileName) Then
+            MsgBox("Cannot overwrite " & fileName & ". Close the file and try again.")
+            Exit Sub
+        End If
 
         document.Save(fileName)
+        If Not System.IO.File.Exists(fileName) Then
+            MsgBox("Cannot save " & fileName & ".")
+            Exit Sub
+        End If
 
         ' ...and start a viewer.
         ApriPdf(fileName)
@@ -916,9 +931,12 @@ Private Sub rbtEfficenza_CheckedChanged(ByVal sender As System.Object, ByVal e A
         , txtDeltaPiLanrotec.Leave, txtPerditeConcorrenza.Leave, txtPotCmpAria.Leave, txtEffCmpAria.Leave, txtPortataConcorrenza.Leave
         Dim txtBox As TextBox
         txtBox = CType(sender, TextBox)
-        ' Turns a typed point into a comma, matching the comma decimals of defaults such as "5,5".
+        ' When the culture uses comma decimals, turns a typed point into a comma, matching the
+        ' comma decimals of defaults such as "5,5".
         ' The implicit string-to-Double conversions here read text with the current culture.
-        txtBox.Text = txtBox.Text.Replace(".", ",")
+        If System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator = "," AndAlso Not txtBox.Text.Contains(",") Then
+            txtBox.Text = txtBox.Text.Replace(".", ",")
+        End If
     End Sub
 
     Private Sub cmbPerditeCaricoUM_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPerditeCaricoUM.SelectedIndexChanged
