@@ -327,11 +327,11 @@ Partial Public Class FormSelection
     End Sub
 
     ''' <summary>
-    ''' This runs when focus leaves the box, not on each keystroke. Every dot becomes a comma, so
-    ''' "12.5" turns into "12,5".
+    ''' This runs when focus leaves the box, not on each keystroke. Every dot becomes the culture's
+    ''' decimal mark, so "12.5" turns into "12,5" in Italian.
     ''' </summary>
     Private Sub txtAirFlow_TextChanged(sender As Object, e As EventArgs) Handles txtAirFlow.Leave
-        txtAirFlow.Text = txtAirFlow.Text.Replace(".", ",")
+        txtAirFlow.Text = txtAirFlow.Text.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
     End Sub
 
 End Class

@@ -183,9 +183,9 @@ Partial Public Class FormSelection
             T_Ambiente = Me.txtTempAirAcqRaffCond.Text
         End If
 
-        ' Dots become commas, e.g. "12.5" becomes "12,5", and the changed text is written back to
-        ' the box.
-        Me.txtAirFlow.Text = Me.txtAirFlow.Text.Replace(".", ",")
+        ' Dots become the culture's decimal mark, e.g. "12.5" becomes "12,5" in Italian, and the
+        ' changed text is written back to the box.
+        Me.txtAirFlow.Text = Me.txtAirFlow.Text.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
         ' An empty flow field is taken as "0".
         FlowRichiesto = IIf(Me.txtAirFlow.Text = "", "0", Me.txtAirFlow.Text)
 

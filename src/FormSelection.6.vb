@@ -107,11 +107,11 @@ Partial Public Class FormSelection
         End If
         dataResult.Rows(23).Cells(dataResult.Columns.Count - 1).Value = IIf(ESSICCATORE_SELEZIONATO.ScartoPortata >= 0, ESSICCATORE_SELEZIONATO.ScartoPortata, "-")
         dataResult.Rows(24).Cells(dataResult.Columns.Count - 1).Value = ESSICCATORE_SELEZIONATO.Alimentazione
-        ' The typed point is swapped for a comma before CDbl, which parses with the current
-        ' culture. Non-numeric text raises an exception here, outside any Try.
-        dataResult.Rows(25).Cells(dataResult.Columns.Count - 1).Value = Format(CDbl(txtTempAsp.Text.Replace(".", ",")), "0.00")
-        dataResult.Rows(26).Cells(dataResult.Columns.Count - 1).Value = Format(CDbl(txtPressAsp.Text.Replace(".", ",")), "0.00")
-        dataResult.Rows(27).Cells(dataResult.Columns.Count - 1).Value = Format(CDbl(txtUMREL.Text.Replace(".", ",")), "0.00")
+        ' A typed comma is swapped for a point before parsing with the invariant culture.
+        ' Non-numeric text raises an exception here, outside any Try.
+        dataResult.Rows(25).Cells(dataResult.Columns.Count - 1).Value = Format(Double.Parse(txtTempAsp.Text.Replace(",", "."), Globalization.CultureInfo.InvariantCulture), "0.00")
+        dataResult.Rows(26).Cells(dataResult.Columns.Count - 1).Value = Format(Double.Parse(txtPressAsp.Text.Replace(",", "."), Globalization.CultureInfo.InvariantCulture), "0.00")
+        dataResult.Rows(27).Cells(dataResult.Columns.Count - 1).Value = Format(Double.Parse(txtUMREL.Text.Replace(",", "."), Globalization.CultureInfo.InvariantCulture), "0.00")
 
         Dim check As Boolean = False
         dataResult.Rows(28).Cells(dataResult.Columns.Count - 1) = New DataGridViewCheckBoxCell
