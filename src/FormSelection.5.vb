@@ -471,14 +471,14 @@ Partial Public Class FormSelection
         End If
 
         If DryRating.Variabili_Pubbliche.UMCondwater = "gal/min" Then
-            DryRating.Variabili_Pubbliche.Conv_Galmin = 3.666153911
+            DryRating.Variabili_Pubbliche.Conv_Galmin = M3h_Galmin
         Else
             DryRating.Variabili_Pubbliche.Conv_Galmin = 1
         End If
 
         ' Only one of the two factors differs from 1, depending on whether gal/h is chosen.
         If DryRating.Variabili_Pubbliche.UMTotal = "gal/h" Then
-            DryRating.Variabili_Pubbliche.Conv_Galhr = 0.0002199692347
+            DryRating.Variabili_Pubbliche.Conv_Galhr = Grh_Galh
             DryRating.Variabili_Pubbliche.Conv_Lth = 1
         Else
             DryRating.Variabili_Pubbliche.Conv_Galhr = 1
