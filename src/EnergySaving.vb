@@ -1120,8 +1120,11 @@ Public Class EnergySaving
             Dim da As OleDbDataAdapter
             strQuery = "SELECT NomeControllo ," & language & " FROM tbl_DryRating where form='EnergySaving'"
             da = New OleDbDataAdapter(strQuery, conn)
-            da.Fill(dt)
-            conn.Close()
+            Try
+                da.Fill(dt)
+            Finally
+                conn.Close()
+            End Try
 
             lblDetail.Text = dt.Rows(0).Item(1).ToString
             lblModelDryer.Text = dt.Rows(1).Item(1).ToString

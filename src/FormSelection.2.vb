@@ -156,8 +156,11 @@ Partial Public Class FormSelection
             ' that language.
             l_sSQL = "SELECT " & language & " FROM tbl_DryRating where form='Hash' and NomeControllo like 'column%' "
             l_adoDataAdapter = New System.Data.OleDb.OleDbDataAdapter(l_sSQL, l_adoConnection)
-            l_adoDataAdapter.Fill(l_adoDataTable)
-            l_adoConnection.Close()
+            Try
+                l_adoDataAdapter.Fill(l_adoDataTable)
+            Finally
+                l_adoConnection.Close()
+            End Try
 
             ' The header text comes from the first matching row. With no rows, Rows(0) throws, the
             ' catch ends the method and no columns are added.

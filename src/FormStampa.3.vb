@@ -21,9 +21,11 @@ Partial Public Class FormStampa
 
             sSQL = "SELECT NomeControllo ," + language + " FROM tbl_DryRating where form='FormStampa'"
             Dim da As New OleDbDataAdapter(sSQL, connLOCALE)
-            da.Fill(tbl)
-
-            connLOCALE.Close()
+            Try
+                da.Fill(tbl)
+            Finally
+                connLOCALE.Close()
+            End Try
 
             ' Captions are read by row position, not NomeControllo, so rows for FormStampa must
             ' come back in this order; fewer than six rows stops at the missing one.

@@ -188,6 +188,8 @@ Module Varie
 
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If conS2 IsNot Nothing Then conS2.Close()
         End Try
 
 
@@ -225,6 +227,8 @@ Module Varie
 
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If conS2 IsNot Nothing Then conS2.Close()
         End Try
 
     End Sub

@@ -709,8 +709,11 @@ Public Class frmCostComp
             Dim query As String = "SELECT NomeControllo ,[" & Strings.Replace(language, "]", "]]") & "] FROM tbl_DryRating where form='frmCostComp'"
             Dim da As New OleDb.OleDbDataAdapter(query, cn)
 
-            da.Fill(dt)
-            cn.Close()
+            Try
+                da.Fill(dt)
+            Finally
+                cn.Close()
+            End Try
 
             For Each R As DataRow In dt.Rows
                 Try
