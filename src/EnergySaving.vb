@@ -183,12 +183,12 @@ Public Class EnergySaving
 
     End Sub
     ''' <summary>
-    ''' Only the energy cost is checked. Zero or a negative value marks the field and returns False.
-    ''' CDbl throws on blank or non-numeric text instead of returning False.
+    ''' Only the energy cost is checked. Zero, a negative value, blank or non-numeric text marks the
+    ''' field and returns False.
     ''' </summary>
     Function ControlloDegliInput() As Boolean
         Dim Flag As Boolean = True
-        If (CDbl(txtCostoEnergia.Text) <= 0) Then
+        If Not IsNumeric(txtCostoEnergia.Text) OrElse CDbl(txtCostoEnergia.Text) <= 0 Then
             txtCostoEnergia.BackColor = Color.FromArgb(255, 221, 221)
             Label6.Visible = True
             Label8.Visible = True
