@@ -129,6 +129,11 @@ Public Class EnergySavingTests
         ValutaEApriEnergySaving({"SPE 026-ES"}, Sub(es)
                                                   es.optWorld.Checked = True
                                                   es.cmbCountry.SelectedItem = "Milano"
+                                                  ' un prezzo vuoto è segnato, il calcolo non parte
+                                                  es.txtCostoEnergia.Text = ""
+                                                  es.btnCalculate.PerformClick()
+                                                  Assert.Equal(Color.FromArgb(255, 221, 221).ToArgb, es.txtCostoEnergia.BackColor.ToArgb)
+                                                  Assert.False(es.BackgroundWorker1.IsBusy)
                                                   es.txtCostoEnergia.Text = "0,15"
                                                   Assert.True(Calcola(es) > 0)
                                                   NelDialogo(Of FormESHelp)(Sub() es.btnInfo.PerformClick(),
@@ -180,7 +185,14 @@ Public Class EnergySavingTests
             Assert.Equal(1, Messaggi(Sub() cmp.btnCalculate.PerformClick()))
             Assert.Equal(Color.FromArgb(255, 221, 221).ToArgb, cmp.txtValori6.BackColor.ToArgb)
             Assert.Equal("", cmp.txtSavingTotale.Text)
-            cmp.txtValori6.Text = "7000"
+            ' un prezzo non numerico è segnato come quello vuoto; la perdita vuota è rifiutata
+            cmp.txtValori6.Text = "7000" : cmp.txtValori2.Text = "cinquemila"
+            Assert.Equal(1, Messaggi(Sub() cmp.btnCalculate.PerformClick()))
+            Assert.Equal(Color.FromArgb(255, 221, 221).ToArgb, cmp.txtValori2.BackColor.ToArgb)
+            cmp.txtValori2.Text = "5000" : cmp.txtValori4.Text = ""
+            Assert.Equal(1, Messaggi(Sub() cmp.btnCalculate.PerformClick()))
+            Assert.Equal("", cmp.txtSavingTotale.Text)
+            cmp.txtValori4.Text = "20"
             cmp.btnCalculate.PerformClick()
             ' perdite di carico: 4995; consumo: 1500 × 6/4 − 1500 = 750
             Assert.Equal("5745", cmp.txtSavingTotale.Text)

@@ -101,17 +101,24 @@ Public Class ManualRatingTests
             f.optR407C.Checked = True
             Assert.NotNull(Valuta(f, "PST 300"))
             Assert.Empty(messaggi)
+            ' umidità oltre il 100 %: il messaggio dice il limite
+            f.txtUMREL.Text = "120"
+            f.SSTab1.SelectedIndex = 0
+            Dim testi = Avvio_Test.CalcolaChiudendoDialoghi(f, Function(dlg) CStr(dlg.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dlg)))
+            Assert.Contains("100%", Assert.Single(testi))
         End Using
     End Sub
 
     <Fact>
-    Public Sub SottoNAStandardLaCapacitaDelCondensatoreEInBtuMin()
+    Public Sub SottoNAStandardIlCondensatoreEInBtuMinELAcquaInGalloniUS()
         Using f As New FormSelection
             f.Show()
             f.cmbCondtions.SelectedIndex = 1    ' N.A. Standard
             Valuta(f, "PST 300")                ' acqua: PST 300W
             Assert.Equal("Btu/min", f.dataResult.Rows(13).Cells(1).Value)
             Assert.InRange(CDbl(f.dataResult.Rows(13).Cells(2).Value) / ESSICCATORE_SELEZIONATO.ReqCondCapacity, 56.8, 56.95)
+            ' 1 m³/h = 4,403 gal/min US
+            Assert.InRange(CDbl(f.dataResult.Rows(19).Cells(2).Value) / ESSICCATORE_SELEZIONATO.WaterFlow, 4.39, 4.42)
         End Using
     End Sub
 
@@ -157,6 +164,9 @@ Public Class ManualRatingTests
                 Assert.Equal({"DH4", "DH6", "DH12", "DH22"}, f.cmbModel.Items.Cast(Of String))
                 Valuta(f, "DH12")
                 Assert.Equal({"DH 012"}, intestazioni(f))
+                ' a 60 Hz nessuna PST o PSH per R134a
+                f.opt60Hz.Checked = True
+                Assert.False(f.optPST.Enabled Or f.optPSH.Enabled)
             End Using
             Assert.Empty(messaggi)
         Finally
