@@ -459,7 +459,7 @@ Partial Public Class FormSelection
         ' Factors are set to 1 when the metric unit is chosen, so multiplying by them leaves
         ' values unchanged.
         If DryRating.Variabili_Pubbliche.UMHeat = "Btu/min" Then
-            DryRating.Variabili_Pubbliche.Conv_Btu = 56.86902722
+            DryRating.Variabili_Pubbliche.Conv_Btu = Kw_BTUmin
         Else
             DryRating.Variabili_Pubbliche.Conv_Btu = 1
         End If
@@ -482,7 +482,7 @@ Partial Public Class FormSelection
             DryRating.Variabili_Pubbliche.Conv_Lth = 1
         Else
             DryRating.Variabili_Pubbliche.Conv_Galhr = 1
-            DryRating.Variabili_Pubbliche.Conv_Lth = 0.001
+            DryRating.Variabili_Pubbliche.Conv_Lth = Grh_Lth
         End If
     End Sub
 End Class
