@@ -61,7 +61,7 @@ Module Varie
             End If
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -77,7 +77,7 @@ Module Varie
             xml.DocumentElement.SelectSingleNode("/DryRatingConfig/Cliente").InnerText = CLIENTE
             xml.Save("DryRatingConfig.xml")
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -116,7 +116,7 @@ Module Varie
 
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             If conS2 IsNot Nothing Then conS2.Close()
         End Try
@@ -152,7 +152,7 @@ Module Varie
 
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             If conS2 IsNot Nothing Then conS2.Close()
         End Try
@@ -187,7 +187,7 @@ Module Varie
             Next i
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             If conS2 IsNot Nothing Then conS2.Close()
         End Try
@@ -226,7 +226,7 @@ Module Varie
 
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             If conS2 IsNot Nothing Then conS2.Close()
         End Try
