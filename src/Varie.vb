@@ -84,7 +84,7 @@ Module Varie
 
     Public Sub RecuperaRigheDiStampa()
 
-        Dim test2 As String
+        Dim sql As String
         Dim conS2 As OleDb.OleDbConnection
         Dim dbAdapS2 As OleDb.OleDbDataAdapter
         Dim dTable2 As DataTable
@@ -103,8 +103,8 @@ Module Varie
 
             ' No ORDER BY, so the index of each print line follows the order the provider returns;
             ' the second column fills Stampa2Row with the UK text.
-            test2 = "SELECT " + language + ", UK FROM tbl_DryRating where form='Print' and NomeControllo like 'printrow%' "
-            dbAdapS2 = New OleDb.OleDbDataAdapter(test2, conS2)
+            sql = "SELECT " + language + ", UK FROM tbl_DryRating where form='Print' and NomeControllo like 'printrow%' "
+            dbAdapS2 = New OleDb.OleDbDataAdapter(sql, conS2)
             dbAdapS2.Fill(dTable2)
 
             conS2.Close()
@@ -126,7 +126,7 @@ Module Varie
 
     Public Sub RecuperaRigheDiStampaLangChoice(langChoice As String)
 
-        Dim test2 As String
+        Dim sql As String
         Dim conS2 As OleDb.OleDbConnection
         Dim dbAdapS2 As OleDb.OleDbDataAdapter
         Dim dTable2 As DataTable
@@ -141,8 +141,8 @@ Module Varie
             conS2.ConnectionString = My.Settings.DryRatingConnectionString1
             conS2.Open()
 
-            test2 = "SELECT " + langChoice + " FROM tbl_DryRating where form='Print' and NomeControllo like 'printrow%' "
-            dbAdapS2 = New OleDb.OleDbDataAdapter(test2, conS2)
+            sql = "SELECT " + langChoice + " FROM tbl_DryRating where form='Print' and NomeControllo like 'printrow%' "
+            dbAdapS2 = New OleDb.OleDbDataAdapter(sql, conS2)
             dbAdapS2.Fill(dTable2)
 
             conS2.Close()
@@ -162,7 +162,7 @@ Module Varie
 
     Public Sub RecuperaElementiGenerici()
 
-        Dim test2 As String
+        Dim sql As String
         Dim conS2 As OleDb.OleDbConnection
         Dim dbAdapS2 As OleDb.OleDbDataAdapter
         Dim dTable2 As DataTable
@@ -177,8 +177,8 @@ Module Varie
             conS2.ConnectionString = My.Settings.DryRatingConnectionString1
             conS2.Open()
 
-            test2 = "SELECT " + language + " FROM tbl_DryRating where form='General' and NomeControllo like 'strgen%' "
-            dbAdapS2 = New OleDb.OleDbDataAdapter(test2, conS2)
+            sql = "SELECT " + language + " FROM tbl_DryRating where form='General' and NomeControllo like 'strgen%' "
+            dbAdapS2 = New OleDb.OleDbDataAdapter(sql, conS2)
             dbAdapS2.Fill(dTable2)
 
             conS2.Close()
@@ -198,7 +198,7 @@ Module Varie
     Public Sub RecuperaMessaggiDiErrore()
 
 
-        Dim test2 As String
+        Dim sql As String
         Dim conS2 As OleDb.OleDbConnection
         Dim dbAdapS2 As OleDb.OleDbDataAdapter
         Dim dTable2 As DataTable
@@ -214,8 +214,8 @@ Module Varie
 
             ' Unlike the print lines, errors are ordered by id, so MsgError(i) follows the id
             ' order.
-            test2 = "SELECT " + language + " FROM tbl_DryRating where form='MsgError' and NomeControllo like 'error%' ORDER BY id "
-            dbAdapS2 = New OleDb.OleDbDataAdapter(test2, conS2)
+            sql = "SELECT " + language + " FROM tbl_DryRating where form='MsgError' and NomeControllo like 'error%' ORDER BY id "
+            dbAdapS2 = New OleDb.OleDbDataAdapter(sql, conS2)
             dbAdapS2.Fill(dTable2)
 
             conS2.Close()
