@@ -1,5 +1,5 @@
 ' Stand-in for Microsoft.Office.Interop.Excel (COM, not to be had here).
-' Only the members the program calls (FormSelection.7.vb, tsbExcelExport_Click). The sheet keeps the
+' Only the members the program calls (FormSelection.Toolbar.vb, tsbExcelExport_Click). The sheet keeps the
 ' cells that were set; Workbook.SaveAs writes them to the path, one sheet row a line, tab between
 ' cells. The formatting members only keep their values.
 Namespace Global.Microsoft.Office.Interop.Excel

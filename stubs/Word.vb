@@ -1,6 +1,6 @@
 ' Stand-in for Microsoft.Office.Interop.Word (COM, not to be had here).
 ' Only the members the program names: WdUnits (aliased in FormStampa.vb) and what creaDoc calls
-' (FormSelection.17.vb). The document keeps its text; Document.SaveAs writes it to the path, one
+' (FormSelection.CreaDoc.vb). The document keeps its text; Document.SaveAs writes it to the path, one
 ' paragraph a line.
 Namespace Global.Microsoft.Office.Interop.Word
 

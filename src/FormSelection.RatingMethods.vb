@@ -87,7 +87,7 @@ Partial Public Class FormSelection
     ''' <summary>
     ''' Reads the unit chosen in each combo (orders in CaricaUnitaMisura) and turns the inputs stored
     ''' by MemorizzaMaskEdBox into the units the calculations use: Nm³/h, bar g, °C, m²h°C/kcal. MEMO
-    ''' turns the results back (FormSelection.5.vb), ControlloInput shows its limits in these units.
+    ''' turns the results back (FormSelection.MemoAndOutputSheet.vb), ControlloInput shows its limits in these units.
     ''' TAC or T_Ambiente, whichever MemorizzaMaskEdBox has just read, is converted in place.
     ''' </summary>
     Private Sub UNITMIS()
