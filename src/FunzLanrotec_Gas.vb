@@ -9,7 +9,7 @@ Module FunzLanrotec_Gas
     ''' <summary>
     ''' Specific heat of dry air in kJ/(kg·K): 0.24 kcal/(kg·K), the value behind the 0.31032
     ''' kcal/(Nm³·K) of ENTALPIA and of the first-law lines (0.24 × 1.293). With it, the outlet
-    ''' enthalpy of PST.5.vb and SPL.vb closes the balance that gave the outlet temperature.
+    ''' enthalpy of PST.AggiornamentoCalcolo.vb and SPL.vb closes the balance that gave the outlet temperature.
     ''' </summary>
     Public Function Cp_Aria(ByVal Temperatura As Double, ByVal Pressione As Double) As Double
         'risultato in kJ/(kg·K): il valore costante 0,24 kcal/(kg·K) di ENTALPIA
@@ -39,7 +39,7 @@ Module FunzLanrotec_Gas
     ''' <summary>
     ''' Enthalpy of humid air in kcal/Nm³ from 0 °C: dry air Cp_Aria × 1.293 kg/Nm³ × T, plus per
     ''' gram of vapour 0.595 kcal latent heat and 0.46 cal/(g·K) sensible heat (the outlet
-    ''' enthalpy line of PST.5.vb and SPL.vb). Fluido names the fluid: the callers pass only air
+    ''' enthalpy line of PST.AggiornamentoCalcolo.vb and SPL.vb). Fluido names the fluid: the callers pass only air
     ''' ("aria", "ARIA").
     ''' </summary>
     Public Function Entalpia_specifica(ByVal Temperatura As Double, ByVal Pressione As Double, ByVal UmiditàRelativa As Double, ByVal Fluido As String) As Double

@@ -26,9 +26,9 @@ Public Class AirPropertiesTests
 
     <Fact>
     Public Sub Entalpia_ComeLaRigaDiUscitaDiPST()
-        ' Dry air: 0.31032 kcal/(Nm³·K), the first-law constant of PST.5.vb:37.
+        ' Dry air: 0.31032 kcal/(Nm³·K), the first-law constant of PST.AggiornamentoCalcolo.vb:37.
         Assert.Equal(9.3096, Entalpia_specifica(30, 7, 0, "aria"), 4)
-        ' Saturated air at 20 °C, 7 bar g: the inline outlet enthalpy of PST.5.vb:42.
+        ' Saturated air at 20 °C, 7 bar g: the inline outlet enthalpy of PST.AggiornamentoCalcolo.vb:42.
         Dim x = Umidità_specifica(20, 7, 100)
         Assert.Equal(Cp_Aria(20, 7) * 0.2388458966 * 1.293 * 20 + (0.595 + 20 * 4.6 / 10000) * x, Entalpia_specifica(20, 7, 100, "ARIA"), 9)
     End Sub
