@@ -228,7 +228,6 @@ Partial Public Class FormSelection
             Dim da As New OleDb.OleDbDataAdapter(sqlq, conn)
             'riempimento tabella
             da.Fill(table)
-            conn.Close()
         Finally
             conn.Close()
         End Try

@@ -107,7 +107,6 @@ Module Varie
             dbAdapS2 = New OleDb.OleDbDataAdapter(sql, conS2)
             dbAdapS2.Fill(dTable2)
 
-            conS2.Close()
             ' Slots past the returned rows are not cleared and keep texts from an earlier load.
             For i = 0 To dTable2.Rows.Count - 1
                 StampaRow(i) = dTable2.Rows(i)(0).ToString
@@ -145,7 +144,6 @@ Module Varie
             dbAdapS2 = New OleDb.OleDbDataAdapter(sql, conS2)
             dbAdapS2.Fill(dTable2)
 
-            conS2.Close()
             For i = 0 To dTable2.Rows.Count - 1
                 Stampa2Lang(i) = dTable2.Rows(i)(0).ToString
             Next i
@@ -181,7 +179,6 @@ Module Varie
             dbAdapS2 = New OleDb.OleDbDataAdapter(sql, conS2)
             dbAdapS2.Fill(dTable2)
 
-            conS2.Close()
             For i = 0 To dTable2.Rows.Count - 1
                 ElemGen(i) = dTable2.Rows(i)(0).ToString
             Next i
@@ -218,7 +215,6 @@ Module Varie
             dbAdapS2 = New OleDb.OleDbDataAdapter(sql, conS2)
             dbAdapS2.Fill(dTable2)
 
-            conS2.Close()
 
             For i = 0 To dTable2.Rows.Count - 1
                 MsgError(i) = dTable2.Rows(i)(0).ToString
