@@ -158,9 +158,11 @@ Public Class EnergySaving
     End Sub
     ''' <summary>
     ''' Order matters here. AggiornaSettaggi copies the form into the shared variables the worker
-    ''' reads, so it must run before RunWorkerAsync. RunWorkerAsync needs an idle worker.
+    ''' reads, so it must run before RunWorkerAsync. RunWorkerAsync needs an idle worker, so a click
+    ''' while a calculation is still running is ignored.
     ''' </summary>
     Private Sub btnCalculate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCalculate.Click
+        If BackgroundWorker1.IsBusy Then Exit Sub
         Dim Flag As Boolean
         ' chiamata a funzione di controllo sui campi immessi
         Flag = ControlloDegliInput()
@@ -491,9 +493,9 @@ Public Class EnergySaving
 
     End Sub
     ''' <summary>
-    ''' Saving for models whose name starts with "SPE". Unlike the classic path, it reads the four
-    ''' day counts from the text boxes. It overwrites all four seasonal savings, and unchecked
-    ''' seasons get 0.
+    ''' Saving for models whose name starts with "SPE". Like the classic path, it runs on the worker
+    ''' thread and reads only shared variables; its message is shown on the form's thread. It
+    ''' overwrites all four seasonal savings, and unchecked seasons get 0.
     ''' </summary>
     Private Sub CalcolaRisparmioEnergeticoSPE()
         '***********************
@@ -516,7 +518,7 @@ Public Class EnergySaving
                     ' In Fahrenheit the limit is shown as 50 × 1.8 + 32 = 122.0.
                     Msg = FormatNumber(MaxTempAmbien * 1.8 + 32, 1) & "°F "
                 End If
-                MessageBox.Show(MsgError(26) & " " & Msg & vbCr & " " & MsgError(12) & " " & DITTA, MsgError(25), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Me.Invoke(New MethodInvoker(Sub() MessageBox.Show(MsgError(26) & " " & Msg & vbCr & " " & MsgError(12) & " " & DITTA, MsgError(25), MessageBoxButtons.OK, MessageBoxIcon.Error)))
                 control = False 'se la temperatura è maggiore il calcolo non viene eseguito
             End If
 
@@ -577,17 +579,16 @@ Public Class EnergySaving
             End If
         Next
 
-        ' The day counts come straight from the text boxes. CDbl throws on blank or non-numeric
-        ' text, for unchecked seasons too, and that ends the worker run. Example: usage 4 at 50%,
-        ' 3 kW and 60 days give (12 − 8.41) × 60 ≈ 215 kWh.
-        SommaCostoAnnoSPE(0) = SommaCostoAnnoSPE(0) * CDbl(txtGiorniInverno.Text)
-        SommaKw_AssSPE(0) = SommaKw_AssSPE(0) * CDbl(txtGiorniInverno.Text)
-        SommaCostoAnnoSPE(1) = SommaCostoAnnoSPE(1) * CDbl(txtGiorniPrimavera.Text)
-        SommaKw_AssSPE(1) = SommaKw_AssSPE(1) * CDbl(txtGiorniPrimavera.Text)
-        SommaCostoAnnoSPE(2) = SommaCostoAnnoSPE(2) * CDbl(txtGiorniEstate.Text)
-        SommaKw_AssSPE(2) = SommaKw_AssSPE(2) * CDbl(txtGiorniEstate.Text)
-        SommaCostoAnnoSPE(3) = SommaCostoAnnoSPE(3) * CDbl(txtGiorniAutunno.Text)
-        SommaKw_AssSPE(3) = SommaKw_AssSPE(3) * CDbl(txtGiorniAutunno.Text)
+        ' The day counts are those AggiornaSettaggi copied from the text boxes. Example: usage 4 at
+        ' 50%, 3 kW and 60 days give (12 − 8.41) × 60 ≈ 215 kWh.
+        SommaCostoAnnoSPE(0) = SommaCostoAnnoSPE(0) * GiorniLavoroStagionali(0)
+        SommaKw_AssSPE(0) = SommaKw_AssSPE(0) * GiorniLavoroStagionali(0)
+        SommaCostoAnnoSPE(1) = SommaCostoAnnoSPE(1) * GiorniLavoroStagionali(1)
+        SommaKw_AssSPE(1) = SommaKw_AssSPE(1) * GiorniLavoroStagionali(1)
+        SommaCostoAnnoSPE(2) = SommaCostoAnnoSPE(2) * GiorniLavoroStagionali(2)
+        SommaKw_AssSPE(2) = SommaKw_AssSPE(2) * GiorniLavoroStagionali(2)
+        SommaCostoAnnoSPE(3) = SommaCostoAnnoSPE(3) * GiorniLavoroStagionali(3)
+        SommaKw_AssSPE(3) = SommaKw_AssSPE(3) * GiorniLavoroStagionali(3)
 
         SumRisparmio = 0
         For CountYear = 0 To 3
@@ -795,10 +796,10 @@ Public Class EnergySaving
 
         'Periodi di funzionamento
         cmbCountry.SelectedIndex = RigaCittàSelezionata
-        If PeriodiFunzionamento(0) = True Then chkStagioneInver.Checked = True
-        If PeriodiFunzionamento(1) = True Then chkStagionePrimav.Checked = True
-        If PeriodiFunzionamento(2) = True Then chkStagioneEstiva.Checked = True
-        If PeriodiFunzionamento(3) = True Then chkStagioneAutun.Checked = True
+        chkStagioneInver.Checked = PeriodiFunzionamento(0)
+        chkStagionePrimav.Checked = PeriodiFunzionamento(1)
+        chkStagioneEstiva.Checked = PeriodiFunzionamento(2)
+        chkStagioneAutun.Checked = PeriodiFunzionamento(3)
 
         ' giorni lavorativi stagionali
         txtGiorniInverno.Text = GiorniLavoroStagionali(0)
@@ -830,11 +831,16 @@ Public Class EnergySaving
         End If
     End Sub
     ''' <summary>
-    ''' Raised on the UI thread even when DoWork threw, so the indicator always stops.
+    ''' Raised on the UI thread even when DoWork threw, so the indicator always stops; an error
+    ''' clears the saving and is shown.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ProgressIndicator1.Stop()
         ProgressIndicator1.Visible = False
+        If e.Error IsNot Nothing Then
+            txtRisparmio.Text = ""
+            MessageBox.Show(e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
     Private Delegate Sub DelegateAddText(ByVal str As String)
     Private Sub AddText(ByVal str As String)

@@ -52,12 +52,16 @@ Public Class EnergySavingTests
         If errore IsNot Nothing Then Throw New Exception(errore.Message, errore)
     End Sub
 
+    ' Finestre di messaggio aperte da un thread che non e' quello delle form.
+    Private Shared fuoriThread As Integer
+
     ' Esegue azione chiudendo ogni finestra di messaggio che apre; rende quante ne ha chiuse.
     Private Shared Function Messaggi(azione As Action) As Integer
         Dim chiusi As Integer
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name = "MessageBoxForm").ToList
+                                       If f.InvokeRequired Then fuoriThread += 1
                                        f.Close()
                                        chiusi += 1
                                    Next
@@ -71,14 +75,18 @@ Public Class EnergySavingTests
     ' Calcola e attende il BackgroundWorker (al massimo un minuto); rende il risparmio mostrato.
     Private Shared Function Calcola(es As EnergySaving) As Integer
         es.txtRisparmio.Text = ""
+        Avvia(es)
+        Return CInt(es.txtRisparmio.Text)
+    End Function
+
+    Private Shared Sub Avvia(es As EnergySaving)
         es.btnCalculate.PerformClick()
         Dim limite = Now.AddMinutes(1)
         Do
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Loop While es.BackgroundWorker1.IsBusy AndAlso Now < limite
-        Return CInt(es.txtRisparmio.Text)
-    End Function
+    End Sub
 
     <Fact>
     Public Sub RisparmioAnnuoPSTSegueCittàGiorniEPercentualiDiUso()
@@ -102,6 +110,12 @@ Public Class EnergySavingTests
                                                ' i giorni scritti a schermo contano
                                                es.txtGiorniEstate.Text = "10"
                                                risparmi.Add(Calcola(es))
+                                               ' giorni fuori misura: il calcolo si ferma con un messaggio e il
+                                               ' risparmio di prima non resta a schermo
+                                               es.txtGiorniEstate.Text = "100000000"
+                                               Assert.Equal(1, Messaggi(Sub() Avvia(es)))
+                                               Assert.Equal("", es.txtRisparmio.Text)
+                                               es.txtGiorniEstate.Text = "10"
                                                ' tutte le ore al 100 % di portata: nessun risparmio
                                                NelDialogo(Of FormPercentOfUsage)(Sub() es.btnPercUso.PerformClick(),
                                                    Sub(p)
@@ -135,7 +149,13 @@ Public Class EnergySavingTests
                                                   Assert.Equal(Color.FromArgb(255, 221, 221).ToArgb, es.txtCostoEnergia.BackColor.ToArgb)
                                                   Assert.False(es.BackgroundWorker1.IsBusy)
                                                   es.txtCostoEnergia.Text = "0,15"
+                                                  ' un secondo clic a calcolo in corso e' ignorato
+                                                  es.btnCalculate.PerformClick()
                                                   Assert.True(Calcola(es) > 0)
+                                                  ' una media stagionale oltre i 50 °C: il messaggio, dal thread delle form
+                                                  es.txtAverageAmbientTemperatureEstiva.Text = "55"
+                                                  Assert.Equal(1, Messaggi(Sub() Avvia(es)))
+                                                  Assert.Equal(0, fuoriThread)
                                                   NelDialogo(Of FormESHelp)(Sub() es.btnInfo.PerformClick(),
                                                       Sub(h) Assert.StartsWith("[ % di Impiego ]", h.txtHelp01.Text))
                                                   ' per un SPE il confronto è quello dei costi
@@ -154,8 +174,10 @@ Public Class EnergySavingTests
                 es.cmbCountry.SelectedItem = "Roma"
                 es.txtCostoEnergia.Text = "0,22"
                 es.txtGiorniInverno.Text = "50"
+                es.chkStagioneEstiva.Checked = False
                 PercentualiUtilizzo(2, 7) = 9
                 Assert.Equal(0, Messaggi(Sub() es.btnSaveUserProfile.PerformClick()))
+                es.chkStagioneEstiva.Checked = True
                 es.cmbCountry.SelectedItem = "Tokyo"
                 es.txtCostoEnergia.Text = "0,9"
                 es.txtGiorniInverno.Text = "1"
@@ -165,6 +187,7 @@ Public Class EnergySavingTests
                 Assert.Equal("9,5", es.txtAverageAmbientTemperatureInvernale.Text)
                 Assert.Equal("0,22", es.txtCostoEnergia.Text)
                 Assert.Equal("50", es.txtGiorniInverno.Text)
+                Assert.False(es.chkStagioneEstiva.Checked)
                 Assert.Equal(9, PercentualiUtilizzo(2, 7))
             End Using
         Finally
