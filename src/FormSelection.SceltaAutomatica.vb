@@ -16,7 +16,7 @@ Partial Public Class FormSelection
         Dim poss2 As Object
         Dim poss3 As Object
         Dim j As Double
-        Dim f As Integer
+        Dim f As Double
         Dim m As Double
         Dim deltapc As Double
         Dim azione As String
@@ -82,6 +82,9 @@ Partial Public Class FormSelection
             ' SUCCESSIVE ALLA PRIMA
             NAM(i1) = 0
         Next
+        ' Slot 0 holds no candidate, yet with two stored entries and the second the best the window
+        ' below starts there (ind(1) = 0), so it reads the same "no result" value.
+        DF_fin(0) = 100
 
         ' CALCOLO DELLE PRESTAZIONI
         ' ciclo 'For' inizializzato ad 1 essendo la cella 0 riservata alle intestazioni

@@ -299,7 +299,8 @@ RicalcolaDp:
                 RESAFRIG(TEV - 1, TCC)
                 PCond = PRESA + Pass
                 CONDENSACQUA(PCond)
-                If DPAC > 100 Or TUSAC <= TAC Then Dp_acqua = 1 : DatiCoerenti = False
+                ' DPAC and TUSAC are ByVal copies here; CONDENSACQUA has just written the shared ones.
+                If Variabili_Pubbliche.DPAC > 100 Or Variabili_Pubbliche.TUSAC <= TAC Then Dp_acqua = 1 : DatiCoerenti = False
             End If
 
             QAA = Flow * 0.312 * (T_Uscita_Dryer - DWPC)
@@ -325,6 +326,8 @@ RicalcolaDp:
         ' holds the search step.
         g = 0.1
         TUSAC = TCC - 0.1
+        ' At 60 Hz the models give the condenser tubes (outer diameter, number, length), not SSCOND.
+        If HERTZ60 = 1 Then SSCOND = Pigreco * DETCond * NtCond * LtCond
 
         Do
             ' This is the water flow per condenser, kept /1000. For example, 30000 over a

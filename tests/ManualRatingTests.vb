@@ -75,6 +75,25 @@ Public Class ManualRatingTests
             Assert.Equal(ngb, Valuta(f, "SPH 012"))
             f.optSPL.Checked = True
             Assert.Equal(Valuta(f, "SPE 018"), Valuta(f, "SPE 018"))
+            ' ZENMEREX ad acqua: l'esito viene dai valori appena calcolati (acqua a 28 °C, oltre 100 kPa di
+            ' perdita, poi a 25 °C), e a 60 Hz la superficie del condensatore e' quella del modello, non
+            ' quella valutata prima
+            f.optR407C.Checked = True
+            f.optAcqua.Checked = True
+            f.optZENMEREX.Checked = True
+            f.txtTempAirAcqRaffCond.Text = "28"
+            Valuta(f, "ZENMEREX 130")
+            Assert.False(DatiCoerenti)
+            f.txtTempAirAcqRaffCond.Text = "25"
+            Valuta(f, "ZENMEREX 130")
+            Assert.True(DatiCoerenti)
+            f.opt60Hz.Checked = True
+            Dim dopo130 = Valuta(f, "ZENMEREX 130")
+            f.opt50Hz.Checked = True
+            Valuta(f, "ZENMEREX 225")
+            f.opt60Hz.Checked = True
+            Assert.Equal(dopo130, Valuta(f, "ZENMEREX 130"))
+            Assert.Empty(messaggi)
         End Using
     End Sub
 
