@@ -171,7 +171,13 @@ Public Class EnergySaving
         End If
 
         ' Faccio il salvataggio dei dati 
-        AggiornaSettaggi()
+        Try
+            AggiornaSettaggi()
+        Catch ex As Exception
+            ' a blank or non-numeric day count or temperature
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
         ' visualizza il motifica di attendere
         ProgressIndicator1.Visible = True
         ProgressIndicator1.Start()
@@ -768,7 +774,12 @@ Public Class EnergySaving
     ''' </summary>
     Private Sub btnSaveUserProfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveUserProfile.Click
         ' salva dati utente input
-        AggiornaSettaggi()
+        Try
+            AggiornaSettaggi()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
 
         SaveUserProfile()
         UserSettings = True

@@ -115,6 +115,9 @@ Public Class EnergySavingTests
                                                es.txtGiorniEstate.Text = "100000000"
                                                Assert.Equal(1, Messaggi(Sub() Avvia(es)))
                                                Assert.Equal("", es.txtRisparmio.Text)
+                                               ' giorni vuoti: un messaggio, nessun calcolo
+                                               es.txtGiorniEstate.Text = ""
+                                               Assert.Equal(1, Messaggi(Sub() Avvia(es)))
                                                es.txtGiorniEstate.Text = "10"
                                                ' tutte le ore al 100 % di portata: nessun risparmio
                                                NelDialogo(Of FormPercentOfUsage)(Sub() es.btnPercUso.PerformClick(),
@@ -188,6 +191,9 @@ Public Class EnergySavingTests
                 Assert.Equal("0,22", es.txtCostoEnergia.Text)
                 Assert.Equal("50", es.txtGiorniInverno.Text)
                 Assert.False(es.chkStagioneEstiva.Checked)
+                ' giorni vuoti: un messaggio, niente salvataggio
+                es.txtGiorniInverno.Text = ""
+                Assert.Equal(1, Messaggi(Sub() es.btnSaveUserProfile.PerformClick()))
                 Assert.Equal(9, PercentualiUtilizzo(2, 7))
             End Using
         Finally
